@@ -1,0 +1,74 @@
+Imports System.Net
+Imports System.Data.SqlClient
+
+Public Class frmUpdate
+
+    Dim filedownload As String
+    Dim client As New WebClient
+
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0L) <> 0 Then
+        Else
+            MyBase.WndProc(m)
+        End If
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Dim ret As Integer = MsgBox("Are you sure want to cancel update process...", MsgBoxStyle.YesNo)
+        If ret = vbYes Then
+            DialogResult = System.Windows.Forms.DialogResult.Cancel
+            client.CancelAsync()
+            client.Dispose()
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "CyvoRia Update Downloading..."
+        AddHandler client.DownloadProgressChanged, AddressOf client_ProgressChanged
+        AddHandler client.DownloadFileCompleted, AddressOf client_DownloadFileCompleted
+        filedownload = System.IO.Path.GetTempPath() & "cyvoriasetup.exe"
+        client.DownloadFileAsync(New Uri("http://www.updates.example/files/cyvoriasetup.exe"), filedownload)
+    End Sub
+
+    Private Sub client_ProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs)
+        Dim bytesIn As Long = e.BytesReceived
+        Dim totalBytes As Long = e.TotalBytesToReceive
+        Dim percentage As Double = bytesIn / totalBytes * 100
+        lblCompleted.Text = Math.Truncate((bytesIn / 1024)).ToString & " KB out of " & Math.Truncate((totalBytes / 1024)).ToString & " KB received."
+        pbstatus.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        lblPercent.Text = pbstatus.Value & "% completed."
+
+        Me.Text = "CyvoRia Update Downloading... " + pbstatus.Value.ToString + "%"
+    End Sub
+
+    Private Sub client_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        If Not e.Cancelled Then
+            Try
+                Process.Start(filedownload)
+                Dim conect As String = "Server=db.updates.example; Database=cyvoria; User Id=<db-user>; password=<db-password>"
+                Dim sqlconection As New SqlConnection(conect)
+                sqlconection.Open()
+                Dim cmd As New SqlCommand
+
+                cmd.Connection = sqlconection
+                cmd.CommandText = "INSERT INTO UPDOWN VALUES (@version, sysdatetime())"
+                cmd.Parameters.AddWithValue("@version", My.Application.Info.Version.ToString)
+                cmd.ExecuteNonQuery()
+                cmd.Dispose()
+                sqlconection.Close()
+                sqlconection.Dispose()
+                DialogResult = System.Windows.Forms.DialogResult.OK
+            Catch ex As Exception
+                'just to be sure something is wrong
+                DialogResult = System.Windows.Forms.DialogResult.Cancel
+                MsgBox(ex.Message)
+            End Try
+
+
+        End If
+        Me.Close()
+    End Sub
+
+
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmMaatri
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuMaatraan As System.Windows.Forms.MenuStrip
+    Friend WithEvents splitTextbox As System.Windows.Forms.SplitContainer
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tsMaatraan As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsCut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsCopy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsPaste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents rtxtSource As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtxtConvert As System.Windows.Forms.RichTextBox
+    Friend WithEvents ssMaatri As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tspProcess As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents tscboFrom As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tslblFrom As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtnConvert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tslblTo As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tscboTo As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbFormat As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents CmenuS As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmSFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmSCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmSSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSClear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,610 @@
+Imports System.Threading
+Imports Microsoft.Office.Interop
+Imports Maatri.Unicode
+Imports Maatri.Tam
+Imports Maatri.Tace16
+Imports Maatri.Ascii
+Imports Maatri.Tab
+Imports Maatri.Harmini
+Imports Maatri.TSCII
+Imports Maatri.ShreeLipi
+Imports Maatri.Anu
+Imports Maatri.Vanavil
+Imports Maatri.Indoword
+
+Partial Public Class frmMaatri
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Win32 message: wParam 0 stops the window repainting and 1 lets it repaint again.
+    ''' </summary>
+    Private Const WM_SETREDRAW As Int32 = 11
+    <System.Runtime.InteropServices.DllImport("user32.dll", SetLastError:=True)> Public Shared Function SendMessage( _
+    ByVal hWnd As IntPtr, _
+    ByVal Msg As Integer, _
+    ByVal wParam As IntPtr, _
+    ByVal lParam As IntPtr _
+) As IntPtr
+    End Function
+    Private Delegate Sub OpenThreadDelegate()
+    ''' <summary>
+    ''' Started on a background thread, but it immediately re-runs itself on the UI thread through
+    ''' Invoke. The dialog, Word automation and paste all happen on the UI thread while the worker
+    ''' waits.
+    ''' </summary>
+    Private Sub OpenThread()
+        If rtxtSource.InvokeRequired Then
+            rtxtSource.Invoke(New OpenThreadDelegate(AddressOf OpenThread))
+        Else
+            OpenFileDialog.Filter = "Text files (*.txt)|*.txt|Rich Text files (*.rtf)|*.rtf|Microsoft Word 97-2003 Document (*.doc)|*.doc|Microsoft Word Document (*.docx) |*.docx"
+            ' Clears the previous name so the dialog opens with an empty file name.
+            OpenFileDialog.FileName = Nothing
+            If OpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                SetStatusText("Opening...")
+                ' FilterIndex is 1-based and follows the filter string's order: 1 txt, 2 rtf, 3
+                ' doc, 4 docx. Reordering the filter requires changing these cases.
+                Select Case OpenFileDialog.FilterIndex
+                    Case 1
+                        rtxtSource.LoadFile(OpenFileDialog.FileName, RichTextBoxStreamType.PlainText)
+                    Case 2
+                        rtxtSource.LoadFile(OpenFileDialog.FileName, RichTextBoxStreamType.RichText)
+                    ' Word files are opened by a hidden Word instance. The whole document is
+                    ' selected, copied to the clipboard and pasted in, so the clipboard's rich
+                    ' text carries the formatting. This replaces whatever the clipboard held.
+                    Case 3, 4
+                        Try
+                            Dim objApp As New Word.Application
+                            objApp.Visible = False
+                            Dim objDoc As New Word.Document
+                            objDoc = objApp.Documents.Open(OpenFileDialog.FileName)
+                            objDoc.Select()
+                            objApp.Selection.Copy()
+                            ' Clearing first makes the paste replace the whole text instead of
+                            ' inserting at the caret.
+                            rtxtSource.Clear()
+                            rtxtSource.Paste()
+                            ' The document is closed and Word quit so that no hidden Word process
+                            ' stays open after a successful load.
+                            objDoc.Close()
+                            objDoc = Nothing
+                            objApp.Quit()
+                        Catch ex As Exception
+                            MsgBox(ex.Message)
+                        End Try
+
+                End Select
+            End If
+        End If
+        ' Reached twice when started from mnuOpen_Click: once inside the marshalled call, and
+        ' again on the worker after Invoke returns. Both passes set the same values, and the first
+        ' already frees trd.
+        SetStatusText("Ready")
+        trd = Nothing
+    End Sub
+
+
+    ''' <summary>
+    ''' Shared by three commands. A click while another background thread is held in trd does
+    ''' nothing.
+    ''' </summary>
+    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click, tsOpen.Click, CmSOpen.Click
+        If IsNothing(trd) Then
+            trd = New Thread(AddressOf OpenThread)
+            trd.Name = "Open"
+            trd.IsBackground = True
+            trd.Start()
+
+        End If
+    End Sub
+    Private Sub mnuSplitVertical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSplitVertical.Click
+        splitTextbox.Orientation = Orientation.Vertical
+        mnuSplitVertical.Checked = True
+        mnuSplitHorizontal.Checked = False
+    End Sub
+    Private Sub mnuSplitHorizontal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSplitHorizontal.Click
+        splitTextbox.Orientation = Orientation.Horizontal
+        mnuSplitHorizontal.Checked = True
+        mnuSplitVertical.Checked = False
+    End Sub
+
+    Private Delegate Sub SetStatusTextDelegate(ByVal statustext As String)
+
+    Private Sub SetStatusText(ByVal statustext As String)
+        ' WinForms controls may only be changed on the thread that created them. Called from a
+        ' worker, each of these helpers re-invokes itself on the UI thread and blocks until that
+        ' call finishes.
+        If Me.InvokeRequired Then
+            Me.Invoke(New SetStatusTextDelegate(AddressOf SetStatusText), statustext)
+        Else
+            tsStatus.Text = statustext
+        End If
+    End Sub
+
+    Private Delegate Sub ProcessVisibleDelegate(ByVal provis As Boolean)
+
+
+    Private Sub ProcessVisible(ByVal provis As Boolean)
+        If Me.InvokeRequired Then
+            Me.Invoke(New ProcessVisibleDelegate(AddressOf ProcessVisible), provis)
+        Else
+            tspProcess.Visible = provis
+        End If
+    End Sub
+
+    Private Delegate Sub SetConvertFileDelegate()
+
+    Private Sub SetConvertFile()
+        If rtxtConvert.InvokeRequired Then
+            rtxtConvert.Invoke(New SetConvertFileDelegate(AddressOf SetConvertFile))
+        Else
+            ' Reads the file the formatting worker saved. GetTempPath already ends with a
+            ' separator, so the path has a doubled backslash, which Windows path handling accepts.
+            rtxtConvert.LoadFile(System.IO.Path.GetTempPath() + "\convert")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Byte is enough for 0 to 100 percent; CByte throws for values outside 0 to 255.
+    ''' </summary>
+    Private Delegate Sub SetProcessValuedelegate(ByVal pv As Byte)
+
+    Private Sub SetProcessValue(ByVal pv As Byte)
+        If Me.InvokeRequired Then
+            Me.Invoke(New SetProcessValuedelegate(AddressOf SetProcessValue), pv)
+        Else
+            tspProcess.Value = pv
+        End If
+    End Sub
+
+    Private Delegate Sub RefreshStatusDelegate()
+
+    Private Sub RefreshStatus()
+        If Me.InvokeRequired Then
+            Me.Invoke(New RefreshStatusDelegate(AddressOf RefreshStatus))
+        Else
+            ssMaatri.Refresh()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs on a worker thread against two private RichTextBoxes loaded from the temp files, so the
+    ''' visible panes are never touched here. It walks the converted text word by word, splitting at
+    ''' space, LF, CR or the last character. It copies the matching source word's character and
+    ''' paragraph formatting onto each word.
+    ''' </summary>
+    Private Sub FormatAsSourceThread()
+        SetStatusText("Formatting...")
+        ProcessVisible(True)
+        Dim k As Long = 0
+        Dim m As Long = 0
+        Dim rtxtdummy As New RichTextBox
+        Dim rtbdummy As New RichTextBox
+        rtxtdummy.LoadFile(System.IO.Path.GetTempPath + "\source")
+        rtbdummy.LoadFile(System.IO.Path.GetTempPath + "\convert")
+        For i As Integer = 0 To rtbdummy.TextLength - 1
+            Dim slco As Integer = AscW(rtbdummy.Text.Substring(i, 1))
+            'find the local chars
+            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtbdummy.TextLength - 1 Then
+                ' Selects from the start of the current word up to, but not including, the
+                ' separator, then moves m past the separator. Example: for "ab cd", at i = 2 this
+                ' selects (0, 2) = "ab" and m becomes 3.
+                rtbdummy.Select(m, i - m)
+                m = i + 1
+                ' The scan resumes at k, just past the previous source word, and Exit For ends it
+                ' after one word. Each converted word therefore takes exactly one source word's
+                ' format, paired by position. The nth word here gets the nth word's format there.
+                For j As Integer = k To rtxtdummy.TextLength - 1
+                    Dim slcs As Integer = AscW(rtxtdummy.Text.Substring(j, 1))
+                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtxtdummy.TextLength - 1 Then
+                        rtxtdummy.Select(k, j - k)
+                        ' SelectionFont is Nothing when the selected range holds more than one
+                        ' font. The selection is shortened by one character from its end until a
+                        ' single font covers it, so a mixed word takes the format of its leading
+                        ' run.
+                        While rtxtdummy.SelectionFont Is Nothing
+                            Dim len As Integer = rtxtdummy.SelectionLength
+                            rtxtdummy.Select(k, len - 1)
+                        End While
+                        k = j + 1
+                        ' A failure on one word shows a message box from the worker and the walk
+                        ' continues with the next word.
+                        Try
+                            rtbdummy.SelectionFont = rtxtdummy.SelectionFont
+                            rtbdummy.SelectionColor = rtxtdummy.SelectionColor
+                            rtbdummy.SelectionAlignment = rtxtdummy.SelectionAlignment
+                            rtbdummy.SelectionBullet = rtxtdummy.SelectionBullet
+                            rtbdummy.SelectionIndent = rtxtdummy.SelectionIndent
+                            rtbdummy.SelectionHangingIndent = rtxtdummy.SelectionHangingIndent
+                            rtbdummy.SelectionCharOffset = rtxtdummy.SelectionCharOffset
+                            rtbdummy.SelectionRightIndent = rtxtdummy.SelectionRightIndent
+                            rtbdummy.SelectionTabs = rtxtdummy.SelectionTabs
+                            rtbdummy.ShowSelectionMargin = rtxtdummy.ShowSelectionMargin
+                        Catch ex As Exception
+                            MsgBox(ex.Message)
+                        End Try
+
+                        Exit For
+                    End If
+                Next
+            End If
+            ' Example: i = 50 of 200 characters gives 25. The highest i is length - 1, so the
+            ' value stays below 100 and fits the Byte parameter.
+            SetProcessValue(CByte((i / rtbdummy.TextLength) * 100))
+            SetStatusText("Formatting... (" + tspProcess.Value.ToString + "%). Press ESC to cancel")
+            RefreshStatus()
+
+        Next
+        ' The result goes back through the temp file, and SetConvertFile loads it into the visible
+        ' pane on the UI thread. Save, then load, then delete: deleting first would leave
+        ' SetConvertFile nothing to read.
+        rtbdummy.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
+        SetConvertFile()
+        System.IO.File.Delete(System.IO.Path.GetTempPath + "\convert")
+        System.IO.File.Delete(System.IO.Path.GetTempPath + "\source")
+
+        SetStatusText("Ready")
+        ProcessVisible(False)
+        ' Frees the slot so another open or format can start.
+        trd = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Both panes are saved on the UI thread before the worker starts, because the worker reads
+    ''' only these files.
+    ''' </summary>
+    Private Sub FormatAsSource()
+        rtxtSource.SaveFile(System.IO.Path.GetTempPath + "\source", RichTextBoxStreamType.RichText)
+        rtxtConvert.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
+        If IsNothing(trd) Then
+            trd = New Thread(AddressOf FormatAsSourceThread)
+            trd.Name = "FormatAsSource"
+            trd.IsBackground = True
+            trd.Start()
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same walk, but driven by the source text: each source word claims the next converted word.
+    ''' Chosen when the source is the longer text.
+    ''' </summary>
+    Private Sub FormatAsSource_SourceLengthThread()
+        SetStatusText("Formatting...")
+        ProcessVisible(True)
+        Dim k As Long = 0
+        Dim m As Long = 0
+        Dim rtxtdummy As New RichTextBox
+        Dim rtbdummy As New RichTextBox
+        rtxtdummy.LoadFile(System.IO.Path.GetTempPath + "\source")
+        rtbdummy.LoadFile(System.IO.Path.GetTempPath + "\convert")
+        For i As Integer = 0 To rtxtdummy.TextLength - 1
+            Dim slco As Integer = AscW(rtxtdummy.Text.Substring(i, 1))
+            'find the local chars
+            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtdummy.TextLength - 1 Then
+                rtbdummy.Select(m, i - m)
+                m = i + 1
+                For j As Integer = k To rtbdummy.TextLength - 1
+                    Dim slcs As Integer = AscW(rtbdummy.Text.Substring(j, 1))
+                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtbdummy.TextLength - 1 Then
+                        rtbdummy.Select(k, j - k)
+                        While rtxtdummy.SelectionFont Is Nothing
+                            Dim len As Integer = rtxtdummy.SelectionLength
+                            rtxtdummy.Select(m, len - 1)
+                        End While
+                        k = j + 1
+                        Try
+                            rtbdummy.SelectionFont = rtxtdummy.SelectionFont
+                            rtbdummy.SelectionColor = rtxtdummy.SelectionColor
+                            rtbdummy.SelectionAlignment = rtxtdummy.SelectionAlignment
+                            rtbdummy.SelectionBullet = rtxtdummy.SelectionBullet
+                            rtbdummy.SelectionIndent = rtxtdummy.SelectionIndent
+                            rtbdummy.SelectionHangingIndent = rtxtdummy.SelectionHangingIndent
+                            rtbdummy.SelectionCharOffset = rtxtdummy.SelectionCharOffset
+                            rtbdummy.SelectionRightIndent = rtxtdummy.SelectionRightIndent
+                            rtbdummy.SelectionTabs = rtxtdummy.SelectionTabs
+                            rtbdummy.ShowSelectionMargin = rtxtdummy.ShowSelectionMargin
+                        Catch ex As Exception
+                            MsgBox(ex.Message)
+                        End Try
+                        Exit For
+                    End If
+                Next
+            End If
+            SetProcessValue(CByte((i / rtxtdummy.TextLength) * 100))
+            SetStatusText("Formatting... (" + tspProcess.Value.ToString + "%). Press ESC to cancel")
+            RefreshStatus()
+        Next
+        rtbdummy.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
+        SetConvertFile()
+
+        System.IO.File.Delete(System.IO.Path.GetTempPath + "\convert")
+        System.IO.File.Delete(System.IO.Path.GetTempPath + "\source")
+
+        SetStatusText("Ready")
+        ProcessVisible(False)
+        trd = Nothing
+    End Sub
+
+    Private Sub FormatAsSource_SourceLengh()
+        rtxtSource.SaveFile(System.IO.Path.GetTempPath + "\source", RichTextBoxStreamType.RichText)
+        rtxtConvert.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
+        If IsNothing(trd) Then
+            trd = New Thread(AddressOf FormatAsSource_SourceLengthThread)
+            trd.IsBackground = True
+            trd.Name = "FormatAsSourceLength"
+            trd.Start()
+        End If
+    End Sub
+
+    Private Sub tcbAutoFormat_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tcbAutoFormat.CheckedChanged
+    End Sub
+
+    ''' <summary>
+    ''' The combo index mapping used throughout: 0 Unicode, 1 TACE16, 2 ShreeLipi, 3 Anu, 4 Vanavil,
+    ''' 5 Tam, 6 Tab, 7 TSCII, 8 Tharmini, 9 Indoword. The combo item order must match. Any pair not
+    ''' involving Unicode goes through Unicode: source to Unicode, then Unicode to target. A new
+    ''' encoding needs a case in every inner Select. An index with no case leaves rtxtConvert
+    ''' unchanged.
+    ''' </summary>
+    Private Sub tsbtnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnConvert.Click, mnuConvertNow.Click
+        ' Same encoding: the text is copied unchanged, and formatting follows tsbFormat. Other
+        ' pairs use tcbAutoFormat.
+        If tscboFrom.SelectedIndex = tscboTo.SelectedIndex Then
+            rtxtConvert.Text = rtxtSource.Text
+            If tsbFormat.Checked Then
+                rtxtConvert.UseWaitCursor = True
+                ' Painting of the converted pane is suspended while both selections are reset.
+                ' FormatAsSource only saves the temp files and starts the worker, so redraw
+                ' resumes right after the thread starts. The formatted text appears later, when
+                ' the worker calls SetConvertFile.
+                SendMessage(rtxtConvert.Handle, WM_SETREDRAW, 0, 0)
+                rtxtSource.HideSelection = True
+                ' The longer of the two texts drives the word walk.
+                If rtxtSource.TextLength > rtxtConvert.TextLength Then
+                    FormatAsSource_SourceLengh()
+                Else
+                    FormatAsSource()
+                End If
+                ' Carets go back to the start so neither pane keeps the last selection made.
+                rtxtSource.Select(0, 0)
+                rtxtConvert.Select(0, 0)
+                SendMessage(rtxtConvert.Handle, WM_SETREDRAW, 1, 0)
+                rtxtConvert.Invalidate()
+                rtxtSource.HideSelection = False
+                rtxtConvert.UseWaitCursor = False
+            End If
+        Else
+            Select Case tscboFrom.SelectedIndex
+                Case 0
+                    Select Case tscboTo.SelectedIndex
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(rtxtSource.Text)
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(rtxtSource.Text)
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(rtxtSource.Text)
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(rtxtSource.Text)
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(rtxtSource.Text)
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(rtxtSource.Text)
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(rtxtSource.Text)
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(rtxtSource.Text)
+                    End Select
+                Case 1
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = TACE16toUnicode(rtxtSource.Text)
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(TACE16toUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(TACE16toUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(TACE16toUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(TACE16toUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(TACE16toUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(TACE16toUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(TACE16toUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(TACE16toUnicode(rtxtSource.Text))
+                    End Select
+                Case 5
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = TamtoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(TamtoUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(TamtoUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(TamtoUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(TamtoUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(TamtoUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(TamtoUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(TamtoUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(TamtoUnicode(rtxtSource.Text))
+                    End Select
+                Case 6
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = TabtoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(TabtoUnicode(rtxtSource.Text))
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(TabtoUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(TabtoUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(TabtoUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(TabtoUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(TabtoUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(TabtoUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(TabtoUnicode(rtxtSource.Text))
+                    End Select
+                Case 8
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = TharminitoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(TharminitoUnicode(rtxtSource.Text))
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(TharminitoUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(TharminitoUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(TharminitoUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(TharminitoUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(TharminitoUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(TharminitoUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(TharminitoUnicode(rtxtSource.Text))
+
+                    End Select
+                Case 7
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = TSCIItoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(TSCIItoUnicode(rtxtSource.Text))
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(TSCIItoUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(TSCIItoUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(TSCIItoUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(TSCIItoUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(TSCIItoUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(TSCIItoUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(TSCIItoUnicode(rtxtSource.Text))
+                    End Select
+                Case 2
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = ShreeLipitoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(ShreeLipitoUnicode(rtxtSource.Text))
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(ShreeLipitoUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(ShreeLipitoUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(ShreeLipitoUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(ShreeLipitoUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(ShreeLipitoUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(ShreeLipitoUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(ShreeLipitoUnicode(rtxtSource.Text))
+                    End Select
+                Case 3
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = AnutoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(AnutoUnicode(rtxtSource.Text))
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(AnutoUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(AnutoUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(AnutoUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(AnutoUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(AnutoUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(AnutoUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(AnutoUnicode(rtxtSource.Text))
+                    End Select
+                Case 4
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = VanaviltoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(VanaviltoUnicode(rtxtSource.Text))
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(VanaviltoUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(VanaviltoUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(VanaviltoUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(VanaviltoUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(VanaviltoUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(VanaviltoUnicode(rtxtSource.Text))
+                        Case 9
+                            rtxtConvert.Text = UnicodetoIndoword(VanaviltoUnicode(rtxtSource.Text))
+                    End Select
+                Case 9
+                    Select Case tscboTo.SelectedIndex
+                        Case 0
+                            rtxtConvert.Text = IndowordtoUnicode(rtxtSource.Text)
+                        Case 1
+                            rtxtConvert.Text = UnicodetoTACE16(IndowordtoUnicode(rtxtSource.Text))
+                        Case 5
+                            rtxtConvert.Text = UnicodetoTam(IndowordtoUnicode(rtxtSource.Text))
+                        Case 6
+                            rtxtConvert.Text = UnicodetoTab(IndowordtoUnicode(rtxtSource.Text))
+                        Case 7
+                            rtxtConvert.Text = UnicodetoTSCII(IndowordtoUnicode(rtxtSource.Text))
+                        Case 8
+                            rtxtConvert.Text = UnicodetoTharmini(IndowordtoUnicode(rtxtSource.Text))
+                        Case 2
+                            rtxtConvert.Text = UnicodetoShreeLipi(IndowordtoUnicode(rtxtSource.Text))
+                        Case 3
+                            rtxtConvert.Text = UnicodetoAnu(IndowordtoUnicode(rtxtSource.Text))
+                        Case 4
+                            rtxtConvert.Text = UnicodetoVanavil(IndowordtoUnicode(rtxtSource.Text))
+                    End Select
+            End Select
+            If tcbAutoFormat.Checked Then
+                rtxtConvert.UseWaitCursor = True
+                SendMessage(rtxtConvert.Handle, WM_SETREDRAW, 0, 0)
+                rtxtSource.HideSelection = True
+                If rtxtSource.TextLength > rtxtConvert.TextLength Then
+                    FormatAsSource_SourceLengh()
+                Else
+                    FormatAsSource()
+                End If
+                rtxtSource.Select(0, 0)
+                rtxtConvert.Select(0, 0)
+                SendMessage(rtxtConvert.Handle, WM_SETREDRAW, 1, 0)
+                rtxtConvert.Invalidate()
+                rtxtSource.HideSelection = False
+                rtxtConvert.UseWaitCursor = False
+
+            End If
+        End If
+    End Sub
+
+End Class
