@@ -1,0 +1,24 @@
+#!/usr/bin/env bash
+# Stand-in for Windows: builds the C files of this folder into bin/libwin32.so, the small working
+# replacement for the kernel32, gdi32 and user32 calls the suite declares, and writes bin/mono.config:
+# /etc/mono/config plus the dllmap entries that route those calls here (run Mono with
+# MONO_CONFIG=stubs/win32/bin/mono.config). Called by every project build (Directory.Build.props).
+set -e
+here=$(cd "$(dirname "$0")" && pwd)
+out="$here/bin"; lib="$out/libwin32.so"
+# The called members each Windows DLL routes here; user32.dll is routed here whole.
+kernel32="GetPrivateProfileString WritePrivateProfileString WritePrivateProfileStringA WritePrivateProfileSection"
+gdi32="SelectObject GetFontUnicodeRanges"
+mkdir -p "$out"
+if [ -f "$lib" ] && [ -f "$out/mono.config" ] && [ -z "$(find "$here" -maxdepth 1 -newer "$lib" \( -name '*.c' -o -name 'build.sh' \))" ]; then
+    exit 0
+fi
+tmp=$(mktemp -d)
+gcc -shared -fPIC -O2 -o "$tmp/libwin32.so" "$here"/*.c $(pkg-config --cflags --libs fontconfig 2>/dev/null) -ldl
+entries() { for n in $2; do printf '\t\t<dllentry dll="%s" name="%s" target="%s"/>\n' "$lib" "$n" "$n"; done; }
+{
+    sed -e '/<dllmap dll="i:kernel32.dll">/r /dev/stdin' -e '/<dllmap dll="gdi32.dll"/d' -e '/<\/configuration>/d' /etc/mono/config <<<"$(entries x "$kernel32")"
+    printf '\t<dllmap dll="gdi32.dll" target="libgdiplus.so.0" os="!windows">\n%s\n\t</dllmap>\n' "$(entries x "$gdi32")"
+    printf '\t<dllmap dll="i:user32.dll" target="%s"/>\n</configuration>\n' "$lib"
+} > "$tmp/mono.config"
+mv -f "$tmp/libwin32.so" "$lib"; mv -f "$tmp/mono.config" "$out/mono.config"; rm -rf "$tmp"
