@@ -209,7 +209,7 @@ Partial Class dlgSettings
         '
         Me.cboKey.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboKey.FormattingEnabled = True
-        Me.cboKey.Items.AddRange(New Object() {"None", "F1", "F2", "F3", "F3", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
+        Me.cboKey.Items.AddRange(New Object() {"None", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
         Me.cboKey.Location = New System.Drawing.Point(57, 73)
         Me.cboKey.Name = "cboKey"
         Me.cboKey.Size = New System.Drawing.Size(121, 21)

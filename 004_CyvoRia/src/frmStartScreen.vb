@@ -956,6 +956,7 @@ Public Class frmStartScreen
                 ' Under a custom encoding SetKeyboardDriver only handles Phonetic and Typewriter,
                 ' so the other two layouts are taken out of both combos and disabled in both tray
                 ' menus. They are put back at the top of this handler on the next change.
+                If cbKeyboard.SelectedIndex > DriverTypewriter Then cbKeyboard.SelectedIndex = 0
                 cbKeyboard.Items.Remove("Tamil99")
                 cbKeyboard.Items.Remove("Typewriter After Pulli")
                 cbOnscreenKeyboard.Items.Remove("Tamil99")
@@ -1177,6 +1178,25 @@ Public Class frmStartScreen
                         DriverLoaded.InstallHook(folder + "\" + SelectedMyEncoding + ".enc")
                 End Select
         End Select
+    End Sub
+    ''' <summary>
+    ''' Pushes the hot key, Tamil numerals, auto-correct and language status window options to the
+    ''' loaded driver. Also called when no driver is loaded; then there is nothing to push to.
+    ''' </summary>
+    Private Sub SetDriverOptions()
+        If Not IsNothing(DriverLoaded) Then
+            DriverLoaded.EnableHotKey = EnableHotKey
+            DriverLoaded.SCRL = SCRL
+            DriverLoaded.NUM = NUM
+            DriverLoaded.Ctrl = Ctrl
+            DriverLoaded.Alt = Alt
+            DriverLoaded.Shift = Shift
+            DriverLoaded.vKey = vKey
+            DriverLoaded.TamNUM = TamNUM
+            DriverLoaded.AutoCorrect = AutoCorrect
+            DriverLoaded.ShowOption = ShowOption
+            DriverLoaded.Time = Time
+        End If
     End Sub
     Private Sub mnuOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptions.Click, CMenuOptions.Click
         dlgSettings.cbEnableHotKey.Checked = EnableHotKey
