@@ -86,6 +86,86 @@ Module NUMinWords
     End Function
 
     ''' <summary>
+    ''' The inverse of GetNumberinWords. Every word is looked up in the module's own tables, and a
+    ''' word merged by Join is split back into its parts. Below a crore the counts add up, with
+    ''' ஆயிரம் and இலட்சம் multiplying the count before them; each கோடி or கோடியே closes a group and
+    ''' moves everything read so far up by a crore. Throws on empty text or a word it does not know.
+    ''' </summary>
+    Public Function GetWordstoNUM(ByVal Words As String) As Long
+        Dim Table As New Dictionary(Of String, Long)
+        Table("ஒரு") = 1
+        For i As UInt16 = 1 To 19
+            Table(Trim(GetOnes(i))) = i
+        Next
+        For i As UInt16 = 2 To 9
+            Table(GetTens(i)) = i * 10
+            Table(GetATens(i)) = i * 10
+        Next
+        For i As UInt16 = 1 To 9
+            Table(GetHundreds(i)) = i * 100
+            Table(Trim(GetAHundreds(i))) = i * 100
+        Next
+        Table("ஆயிரம்") = 1000
+        Table("ஆயிரத்து") = 1000
+        Table("இலட்சம்") = 100000
+        Table("இலட்சத்து") = 100000
+        Table("கோடி") = 10000000
+        Table("கோடியே") = 10000000
+
+        Dim total As Long = 0
+        Dim group As Long = 0
+        Dim small As Long = 0
+        Dim count As Integer = 0
+        For Each Word As String In Words.Split(New Char() {" "c, ControlChars.Cr, ControlChars.Lf, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
+            Dim Parts As List(Of Long) = SplitWord(Word, Table)
+            If Parts Is Nothing Then
+                Throw New ArgumentException("Unknown word: " & Word)
+            End If
+            For Each Value As Long In Parts
+                count = count + 1
+                If Value = 10000000 Then
+                    total = (total + group + small) * Value
+                    group = 0
+                    small = 0
+                ElseIf Value >= 1000 Then
+                    ' A bare ஆயிரம் is one thousand.
+                    If small = 0 Then small = 1
+                    group = group + small * Value
+                    small = 0
+                Else
+                    small = small + Value
+                End If
+            Next
+        Next
+        If count = 0 Then
+            Throw New ArgumentException("No number in words")
+        End If
+        Return total + group + small
+    End Function
+
+    ''' <summary>
+    ''' Returns the values of a word: one for a word in Table, or those of the parts that Join merged
+    ''' into it, found where a vowel sign follows a first part that ends in ு. Nothing if unknown.
+    ''' </summary>
+    Private Function SplitWord(ByVal Word As String, ByVal Table As Dictionary(Of String, Long)) As List(Of Long)
+        If Table.ContainsKey(Word) Then
+            Return New List(Of Long)(New Long() {Table(Word)})
+        End If
+        For i As Integer = 1 To Len(Word) - 1
+            Dim Sign As Integer = AscW(Word.Chars(i))
+            Dim Source As String = Left(Word, i) & ChrW(&HBC1)
+            If Sign >= &HBBE And Sign <= &HBCC And Table.ContainsKey(Source) Then
+                Dim Rest As List(Of Long) = SplitWord(ChrW(Sign - 56) & Mid(Word, i + 2), Table)
+                If Rest IsNot Nothing Then
+                    Rest.Insert(0, Table(Source))
+                    Return Rest
+                End If
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
     ''' Spells 0 to 9999999 by consuming tempNum from the left: lakhs, thousands, hundreds, then the
     ''' last two digits. A stage ends the loop with the plain unit word when everything after it is
     ''' zero. Otherwise it appends the connective form and keeps the rest.
