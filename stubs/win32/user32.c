@@ -1,0 +1,250 @@
+/* Stand-in for Windows' user32.dll (and kernel32's GetModuleHandle): the members the keyboard
+   drivers (004_CyvoRia/KeyboardDriver) and the on-screen keyboards declare, for running under Mono
+   on Linux (see build.sh). Called members only. It does for the callers what Windows does:
+   - low-level keyboard hooks (SetWindowsHookEx WH_KEYBOARD_LL) are kept in a chain, newest first;
+     CallNextHookEx passes an event on to the next older hook;
+   - keybd_event and SendInput run the chain synchronously for each event, with LLKHF_INJECTED set,
+     and a key-down that no hook swallowed goes to the foreground application;
+   - GetKeyState answers from the keys that reached the foreground application.
+   The foreground application is a plain text: a key-down it receives adds the character the key
+   types (KEYEVENTF_UNICODE: that character; Backspace removes the last character; Enter adds a
+   newline). If the environment variable WIN32_FOREGROUND_TEXT names a file, that file is the
+   application's text (read, changed and written back on every key, so deleting it starts afresh);
+   otherwise each key it receives is written as a line to standard output. */
+#include <stdint.h>
+#include <stdio.h>
+#include <stdlib.h>
+#include <string.h>
+
+typedef intptr_t (*HOOKPROC)(int nCode, intptr_t wParam, intptr_t lParam);
+
+#define WH_KEYBOARD_LL 13
+#define WM_KEYDOWN 0x100
+#define WM_KEYUP 0x101
+#define WM_SYSKEYDOWN 0x104
+#define WM_SYSKEYUP 0x105
+#define KEYEVENTF_EXTENDEDKEY 1
+#define KEYEVENTF_KEYUP 2
+#define KEYEVENTF_UNICODE 4
+#define LLKHF_EXTENDED 0x01
+#define LLKHF_INJECTED 0x10
+#define LLKHF_UP 0x80
+#define VK_PACKET 0xE7
+
+typedef struct { uint32_t vkCode, scanCode, flags, time; uintptr_t dwExtraInfo; } KBDLLHOOKSTRUCT;
+typedef struct { uint16_t wVk, wScan; uint32_t dwFlags, time; uintptr_t dwExtraInfo; } KEYBDINPUT;
+typedef struct { uint32_t type; union { KEYBDINPUT ki; struct { int32_t dx, dy; uint32_t data, flags, time; uintptr_t extra; } mi; } u; } INPUT;
+
+/* ---- hooks ---- */
+#define MAXHOOKS 64
+static struct { intptr_t id; HOOKPROC proc; } hooks[MAXHOOKS];
+static int nhooks;
+static intptr_t lastid = 0x4B00;
+/* The hook whose procedure is running (innermost event), so CallNextHookEx knows what is next. */
+static intptr_t current[64];
+static int depth;
+
+intptr_t SetWindowsHookEx(int idHook, HOOKPROC lpfn, intptr_t hMod, uint32_t dwThreadId) {
+    (void)hMod; (void)dwThreadId;
+    if (idHook != WH_KEYBOARD_LL || !lpfn || nhooks == MAXHOOKS) return 0;
+    hooks[nhooks].id = ++lastid; hooks[nhooks].proc = lpfn; nhooks++;
+    return lastid;
+}
+
+int UnhookWindowsHookEx(intptr_t hhk) {
+    for (int i = 0; i < nhooks; i++)
+        if (hooks[i].id == hhk) {
+            memmove(&hooks[i], &hooks[i + 1], (size_t)(nhooks - i - 1) * sizeof hooks[0]);
+            nhooks--;
+            return 1;
+        }
+    return 0;
+}
+
+/* Calls the newest hook older than `below` (hooks are stored oldest first); 0 when none is left. */
+static intptr_t call_from(intptr_t below, int nCode, intptr_t wParam, intptr_t lParam) {
+    for (int i = nhooks - 1; i >= 0; i--)
+        if (hooks[i].id < below) {
+            intptr_t saved = current[depth - 1], r;
+            current[depth - 1] = hooks[i].id;
+            r = hooks[i].proc(nCode, wParam, lParam);
+            current[depth - 1] = saved;
+            return r;
+        }
+    return 0;
+}
+
+intptr_t CallNextHookEx(intptr_t hhk, int nCode, intptr_t wParam, intptr_t lParam) {
+    (void)hhk;
+    if (depth == 0) return 0;
+    return call_from(current[depth - 1], nCode, wParam, lParam);
+}
+
+/* ---- key state ---- */
+static uint8_t keystate[256];
+
+short GetKeyState(int nVirtKey) {
+    uint8_t s = keystate[nVirtKey & 0xFF];
+    return (short)(((s & 0x80) ? 0x8000 : 0) | (s & 1));
+}
+
+static int down(int vk) { return keystate[vk] & 0x80; }
+
+static void set_state(int vk, int isdown) {
+    int generic = (vk == 0xA0 || vk == 0xA1) ? 0x10 : (vk == 0xA2 || vk == 0xA3) ? 0x11 : (vk == 0xA4 || vk == 0xA5) ? 0x12 : 0;
+    if (isdown) {
+        if (!(keystate[vk] & 0x80)) keystate[vk] ^= 1;
+        keystate[vk] |= 0x80;
+        if (generic) keystate[generic] |= 0x80;
+    } else {
+        keystate[vk] &= 0x7F;
+        if (generic) {
+            int l = generic == 0x10 ? 0xA0 : generic == 0x11 ? 0xA2 : 0xA4;
+            if (!down(l) && !down(l + 1)) keystate[generic] &= 0x7F;
+        }
+    }
+}
+
+/* ---- the foreground application ---- */
+/* The character a key types on a US keyboard with the present Shift and Caps Lock state; 0 none. */
+static int key_char(int vk) {
+    int shift = down(0x10) != 0, caps = keystate[0x14] & 1;
+    static const char *oem = ";=,-./`", *oemshift = ":+<_>?~", *br = "[\\]'", *brshift = "{|}\"";
+    static const char *digshift = ")!@#$%^&*(";
+    if (vk >= 'A' && vk <= 'Z') return (shift ^ caps) ? vk : vk + 32;
+    if (vk >= '0' && vk <= '9') return shift ? digshift[vk - '0'] : vk;
+    if (vk >= 0x60 && vk <= 0x69) return '0' + vk - 0x60;
+    if (vk >= 0xBA && vk <= 0xC0) return shift ? oemshift[vk - 0xBA] : oem[vk - 0xBA];
+    if (vk >= 0xDB && vk <= 0xDE) return shift ? brshift[vk - 0xDB] : br[vk - 0xDB];
+    if (vk == 0x20) return ' ';
+    if (vk == 0x0D) return '\n';
+    if (vk == 0x09) return '\t';
+    if (vk == 0x08) return '\b';
+    return 0;
+}
+
+static int utf8_put(char *out, unsigned c) {
+    if (c < 0x80) { out[0] = (char)c; return 1; }
+    if (c < 0x800) { out[0] = (char)(0xC0 | c >> 6); out[1] = (char)(0x80 | (c & 0x3F)); return 2; }
+    if (c < 0x10000) { out[0] = (char)(0xE0 | c >> 12); out[1] = (char)(0x80 | ((c >> 6) & 0x3F)); out[2] = (char)(0x80 | (c & 0x3F)); return 3; }
+    out[0] = (char)(0xF0 | c >> 18); out[1] = (char)(0x80 | ((c >> 12) & 0x3F)); out[2] = (char)(0x80 | ((c >> 6) & 0x3F)); out[3] = (char)(0x80 | (c & 0x3F));
+    return 4;
+}
+
+static unsigned high_surrogate;
+
+static void receive(unsigned c) {
+    const char *path = getenv("WIN32_FOREGROUND_TEXT");
+    char u[5] = {0};
+    if (c >= 0xD800 && c < 0xDC00) { high_surrogate = c; return; }
+    if (c >= 0xDC00 && c < 0xE000 && high_surrogate) c = 0x10000 + ((high_surrogate - 0xD800) << 10) + (c - 0xDC00);
+    high_surrogate = 0;
+    if (c != '\b') u[utf8_put(u, c)] = 0;
+    if (!path || !*path) {
+        printf("user32 stand-in: the foreground application received \"%s\"\n", c == '\b' ? "{BACKSPACE}" : c == '\n' ? "{ENTER}" : u);
+        fflush(stdout);
+        return;
+    }
+    size_t len = 0, cap = 4096;
+    char *text = malloc(cap);
+    FILE *f = fopen(path, "rb");
+    if (f) {
+        size_t n;
+        while ((n = fread(text + len, 1, cap - len, f)) > 0) {
+            len += n;
+            if (len == cap) text = realloc(text, cap *= 2);
+        }
+        fclose(f);
+    }
+    if (c == '\b') {
+        while (len > 0 && ((unsigned char)text[len - 1] & 0xC0) == 0x80) len--;
+        if (len > 0) len--;
+    } else {
+        if (len + 5 > cap) text = realloc(text, cap += 8);
+        memcpy(text + len, u, strlen(u)); len += strlen(u);
+    }
+    f = fopen(path, "wb");
+    if (f) { fwrite(text, 1, len, f); fclose(f); }
+    free(text);
+}
+
+/* One keyboard event: through the hook chain, then (a key-down nobody swallowed) to the application. */
+static void key_event(int vk, int scan, uint32_t flags, uintptr_t extra) {
+    KBDLLHOOKSTRUCT info;
+    int up = (flags & KEYEVENTF_KEYUP) != 0, msg;
+    if (flags & KEYEVENTF_UNICODE) vk = VK_PACKET;
+    else if (vk >= 0x10 && vk <= 0x12) vk = 0xA0 + 2 * (vk - 0x10); /* hooks see left/right keys */
+    vk &= 0xFF;
+    if (vk == 0xA4 || vk == 0xA5) msg = up ? WM_KEYUP : WM_SYSKEYDOWN;
+    else if (down(0x12) && !down(0x11)) msg = up ? WM_SYSKEYUP : WM_SYSKEYDOWN;
+    else msg = up ? WM_KEYUP : WM_KEYDOWN;
+    info.vkCode = (uint32_t)vk; info.scanCode = (uint32_t)scan; info.time = 0; info.dwExtraInfo = extra;
+    info.flags = LLKHF_INJECTED | (up ? LLKHF_UP : 0) | ((flags & KEYEVENTF_EXTENDEDKEY) ? LLKHF_EXTENDED : 0);
+    intptr_t r = 0;
+    if (depth < 64) {
+        current[depth++] = INTPTR_MAX;
+        r = call_from(INTPTR_MAX, 0, msg, (intptr_t)&info);
+        depth--;
+    }
+    if (r != 0) return;
+    if (vk != VK_PACKET) set_state(vk, !up);
+    if (up) return;
+    int c = vk == VK_PACKET ? scan : key_char(vk);
+    if (c) receive((unsigned)c);
+}
+
+void keybd_event(uint8_t bVk, uint8_t bScan, uint32_t dwFlags, uintptr_t dwExtraInfo) {
+    key_event(bVk, bScan, dwFlags, dwExtraInfo);
+}
+
+uint32_t SendInput(uint32_t nInputs, const void *pInputs, int cbSize) {
+    uint32_t i;
+    for (i = 0; i < nInputs; i++) {
+        const INPUT *in = (const INPUT *)((const char *)pInputs + (size_t)i * (size_t)cbSize);
+        if (in->type == 1) key_event(in->u.ki.wVk, in->u.ki.wScan, in->u.ki.dwFlags, in->u.ki.dwExtraInfo);
+    }
+    return i;
+}
+
+/* kernel32: every module asked for is "loaded"; one handle stands for all. */
+intptr_t GetModuleHandle(const void *lpModuleName) { (void)lpModuleName; return 0x400000; }
+
+/* ---- window functions (GetForegroundWindow, SetForegroundWindow, Get/SetWindowLong, SendMessage,
+   ReleaseCapture, ...) go below. ---- */
+/* The windows (modWindow in 004_CyvoRia): the foreground handle is the last one set; each window's
+   long values (GWL_EXSTYLE and the like) are remembered per handle and index; messages and mouse
+   capture have no window system behind them here and answer 0. */
+static intptr_t foreground;
+#define MAXLONGS 256
+static struct { intptr_t hwnd; int index; int32_t value; } longs[MAXLONGS];
+static int nlongs;
+
+intptr_t GetForegroundWindow(void) { return foreground; }
+
+int SetForegroundWindow(intptr_t hWnd) { foreground = hWnd; return hWnd != 0; }
+
+int32_t GetWindowLong(intptr_t hWnd, int nIndex) {
+    for (int i = 0; i < nlongs; i++)
+        if (longs[i].hwnd == hWnd && longs[i].index == nIndex) return longs[i].value;
+    return 0;
+}
+
+int32_t SetWindowLong(intptr_t hWnd, int nIndex, int32_t dwNewLong) {
+    int i;
+    for (i = 0; i < nlongs; i++)
+        if (longs[i].hwnd == hWnd && longs[i].index == nIndex) break;
+    if (i == nlongs) {
+        if (nlongs == MAXLONGS) return 0;
+        longs[nlongs].hwnd = hWnd; longs[nlongs].index = nIndex; longs[nlongs].value = 0; nlongs++;
+    }
+    int32_t old = longs[i].value;
+    longs[i].value = dwNewLong;
+    return old;
+}
+
+intptr_t SendMessage(intptr_t hWnd, unsigned Msg, intptr_t wParam, intptr_t lParam) {
+    (void)hWnd; (void)Msg; (void)wParam; (void)lParam;
+    return 0;
+}
+
+int ReleaseCapture(void) { return 0; }
