@@ -5,6 +5,20 @@ Imports SpecialCharacter
 Partial Public Class frmKeyboard
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Latched modifiers and caps lock as the keys show them. TypingMode is True once the window has
+    ''' the no-activate style; ForeGroundWindow holds the window typed into while this one is moved
+    ''' or minimized.
+    ''' </summary>
+    Dim Shift As Boolean = False
+    Dim CapsLockState As Boolean = False
+    Dim ControlState As Boolean = False
+    Dim AltState As Boolean = False
+    Dim TypingMode As Boolean = False
+    Dim ForeGroundWindow As IntPtr
+    Dim HookID As IntPtr
+    Dim HookProc As LowLevelKeyboardProc
+
 
     ''' <summary>
     ''' Handles key messages from the system keyboard hook. Returning 1 swallows the event so no
@@ -960,6 +974,704 @@ Partial Public Class frmKeyboard
         ButtonOem2.Text = ""
 
         ButtonSpace.Text = ""
+
+    End Sub
+
+    Private Sub SetPhoneticButtonText()
+        ButtonOem3.Text = "`"
+        ButtonD1.Text = "1"
+        ButtonD2.Text = "2"
+        ButtonD3.Text = "3"
+        ButtonD4.Text = "4"
+        ButtonD5.Text = "5"
+        ButtonD6.Text = "6"
+        ButtonD7.Text = "7"
+        ButtonD8.Text = "8"
+        ButtonD9.Text = "9"
+        ButtonD0.Text = "0"
+        ButtonOemMinus.Text = "-"
+        ButtonOemPlus.Text = "="
+
+        ButtonQ.Text = "" & ChrW(2947)
+        ButtonW.Text = "" & ChrW(2984) & ChrW(3021)
+        ButtonE.Text = "" & ChrW(2958)
+        ButtonR.Text = "" & ChrW(2992) & ChrW(3021)
+        ButtonT.Text = "" & ChrW(2975) & ChrW(3021)
+        ButtonY.Text = "" & ChrW(2991) & ChrW(3021)
+        ButtonU.Text = "" & ChrW(2953)
+        ButtonI.Text = "" & ChrW(2951)
+        ButtonO.Text = "" & ChrW(2962)
+        ButtonP.Text = "" & ChrW(2986) & ChrW(3021)
+        ButtonOem4.Text = "["
+        ButtonOem6.Text = "]"
+        ButtonOem5.Text = "\"
+
+        ButtonA.Text = "" & ChrW(2949)
+        ButtonS.Text = "" & ChrW(2970) & ChrW(3021)
+        ButtonD.Text = "" & ChrW(2975) & ChrW(3021)
+        ButtonF.Text = "" & ChrW(2986) & ChrW(3021)
+        ButtonG.Text = "" & ChrW(2965) & ChrW(3021)
+        ButtonH.Text = "" & ChrW(3001) & ChrW(3021)
+        ButtonJ.Text = "" & ChrW(2972) & ChrW(3021)
+        ButtonK.Text = "" & ChrW(2965) & ChrW(3021)
+        ButtonL.Text = "" & ChrW(2994) & ChrW(3021)
+        ButtonOem1.Text = ";"
+        ButtonOem7.Text = "'"
+
+        ButtonZ.Text = "" & ChrW(2996) & ChrW(3021)
+        ButtonX.Text = "" & ChrW(2965) & ChrW(3021) & ChrW(2999) & ChrW(3021)
+        ButtonC.Text = "" & ChrW(2970) & ChrW(3021)
+        ButtonV.Text = "" & ChrW(2997) & ChrW(3021)
+        ButtonB.Text = "" & ChrW(2986) & ChrW(3021)
+        ButtonN.Text = "" & ChrW(2985) & ChrW(3021)
+        ButtonM.Text = "" & ChrW(2990) & ChrW(3021)
+        ButtonOemPeriod.Text = "."
+        '-----------------------
+        ButtonOemComma.Text = ","
+        ButtonOem2.Text = "/"
+
+        ButtonSpace.Text = ""
+
+    End Sub
+    Private Sub SetPhoneticButtonText_Shift()
+        ButtonOem3.Text = "~"
+        ButtonD1.Text = "!"
+        ButtonD2.Text = "@"
+        ButtonD3.Text = "#"
+        ButtonD4.Text = "$"
+        ButtonD5.Text = "%"
+        ButtonD6.Text = "^"
+        ButtonD7.Text = "&&"
+        ButtonD8.Text = "*"
+        ButtonD9.Text = "("
+        ButtonD0.Text = ")"
+        ButtonOemMinus.Text = "_"
+        ButtonOemPlus.Text = "+"
+
+        ButtonQ.Text = "" & ChrW(2947)
+        ButtonW.Text = "" & ChrW(2984) & ChrW(3021)
+        ButtonE.Text = "" & ChrW(2959)
+        ButtonR.Text = "" & ChrW(2993) & ChrW(3021)
+        ButtonT.Text = "" & ChrW(2975) & ChrW(3021)
+        ButtonY.Text = "" & ChrW(2991) & ChrW(3021)
+        ButtonU.Text = "" & ChrW(2954)
+        ButtonI.Text = "" & ChrW(2952)
+        ButtonO.Text = "" & ChrW(2963)
+        ButtonP.Text = "" & ChrW(2986) & ChrW(3021)
+        ButtonOem4.Text = "{"
+        ButtonOem6.Text = "}"
+        ButtonOem5.Text = "|"
+
+        ButtonA.Text = "" & ChrW(2950)
+        ButtonS.Text = "" & ChrW(3000) & ChrW(3021)
+        ButtonD.Text = "" & ChrW(2975) & ChrW(3021)
+        ButtonF.Text = "" & ChrW(2986) & ChrW(3021)
+        ButtonG.Text = "" & ChrW(2965) & ChrW(3021)
+        ButtonH.Text = "" & ChrW(3001) & ChrW(3021)
+        ButtonJ.Text = "" & ChrW(2972) & ChrW(3021)
+        ButtonK.Text = "" & ChrW(2965) & ChrW(3021)
+        ButtonL.Text = "" & ChrW(2995) & ChrW(3021)
+        ButtonOem1.Text = ":"
+        ButtonOem7.Text = """"
+
+        ButtonZ.Text = "" & ChrW(2996) & ChrW(3021)
+        ButtonX.Text = "" & ChrW(2965) & ChrW(3021) & ChrW(2999) & ChrW(3021)
+        ButtonC.Text = "" & ChrW(2970) & ChrW(3021)
+        ButtonV.Text = "" & ChrW(2997) & ChrW(3021)
+        ButtonB.Text = "" & ChrW(2986) & ChrW(3021)
+        ButtonN.Text = "" & ChrW(2979) & ChrW(3021)
+        ButtonM.Text = "" & ChrW(2990) & ChrW(3021)
+        ButtonOemPeriod.Text = ">"
+        '-----------------------
+        ButtonOemComma.Text = "<"
+        ButtonOem2.Text = "?"
+    End Sub
+    Private Sub SetPhoneticButtonText_WithEnglish()
+        ButtonOem3.Text = "`"
+        ButtonD1.Text = "1"
+        ButtonD2.Text = "2"
+        ButtonD3.Text = "3"
+        ButtonD4.Text = "4"
+        ButtonD5.Text = "5"
+        ButtonD6.Text = "6"
+        ButtonD7.Text = "7"
+        ButtonD8.Text = "8"
+        ButtonD9.Text = "9"
+        ButtonD0.Text = "0"
+        ButtonOemMinus.Text = "-"
+        ButtonOemPlus.Text = "="
+
+        ButtonQ.Text = "" & ChrW(2947) & vbCr & "q"
+        ButtonW.Text = "" & ChrW(2984) & ChrW(3021) & vbCr & "w"
+        ButtonE.Text = "" & ChrW(2958) & vbCr & "e"
+        ButtonR.Text = "" & ChrW(2992) & ChrW(3021) & vbCr & "r"
+        ButtonT.Text = "" & ChrW(2975) & ChrW(3021) & vbCr & "t"
+        ButtonY.Text = "" & ChrW(2991) & ChrW(3021) & vbCr & "y"
+        ButtonU.Text = "" & ChrW(2953) & vbCr & "u"
+        ButtonI.Text = "" & ChrW(2951) & vbCr & "i"
+        ButtonO.Text = "" & ChrW(2962) & vbCr & "o"
+        ButtonP.Text = "" & ChrW(2986) & ChrW(3021) & vbCr & "p"
+        ButtonOem4.Text = "["
+        ButtonOem6.Text = "]"
+        ButtonOem5.Text = "\"
+
+        ButtonA.Text = "" & ChrW(2949) & vbCr & "a"
+        ButtonS.Text = "" & ChrW(2970) & ChrW(3021) & vbCr & "s"
+        ButtonD.Text = "" & ChrW(2975) & ChrW(3021) & vbCr & "d"
+        ButtonF.Text = "" & ChrW(2986) & ChrW(3021) & vbCr & "f"
+        ButtonG.Text = "" & ChrW(2965) & ChrW(3021) & vbCr & "g"
+        ButtonH.Text = "" & ChrW(3001) & ChrW(3021) & vbCr & "h"
+        ButtonJ.Text = "" & ChrW(2972) & ChrW(3021) & vbCr & "j"
+        ButtonK.Text = "" & ChrW(2965) & ChrW(3021) & vbCr & "k"
+        ButtonL.Text = "" & ChrW(2994) & ChrW(3021) & vbCr & "l"
+        ButtonOem1.Text = ";"
+        ButtonOem7.Text = "'"
+
+        ButtonZ.Text = "" & ChrW(2996) & ChrW(3021) & vbCr & "z"
+        ButtonX.Text = "" & ChrW(2965) & ChrW(3021) & ChrW(2999) & ChrW(3021) & vbCr & "x"
+        ButtonC.Text = "" & ChrW(2970) & ChrW(3021) & vbCr & "c"
+        ButtonV.Text = "" & ChrW(2997) & ChrW(3021) & vbCr & "v"
+        ButtonB.Text = "" & ChrW(2986) & ChrW(3021) & vbCr & "b"
+        ButtonN.Text = "" & ChrW(2985) & ChrW(3021) & vbCr & "n"
+        ButtonM.Text = "" & ChrW(2990) & ChrW(3021) & vbCr & "m"
+        ButtonOemPeriod.Text = "."
+        '-----------------------
+        ButtonOemComma.Text = ","
+        ButtonOem2.Text = "/"
+    End Sub
+    Private Sub SetPhoneticButtonText_WithEnglish_Shift()
+        ButtonOem3.Text = "~"
+        ButtonD1.Text = "!"
+        ButtonD2.Text = "@"
+        ButtonD3.Text = "#"
+        ButtonD4.Text = "$"
+        ButtonD5.Text = "%"
+        ButtonD6.Text = "^"
+        ButtonD7.Text = "&&"
+        ButtonD8.Text = "*"
+        ButtonD9.Text = "("
+        ButtonD0.Text = ")"
+        ButtonOemMinus.Text = "_"
+        ButtonOemPlus.Text = "+"
+
+        ButtonQ.Text = "" & ChrW(2947) & vbCr & "Q"
+        ButtonW.Text = "" & ChrW(2984) & ChrW(3021) & vbCr & "W"
+        ButtonE.Text = "" & ChrW(2959) & vbCr & "E"
+        ButtonR.Text = "" & ChrW(2993) & ChrW(3021) & vbCr & "R"
+        ButtonT.Text = "" & ChrW(2975) & ChrW(3021) & vbCr & "T"
+        ButtonY.Text = "" & ChrW(2991) & ChrW(3021) & vbCr & "Y"
+        ButtonU.Text = "" & ChrW(2954) & vbCr & "U"
+        ButtonI.Text = "" & ChrW(2952) & vbCr & "I"
+        ButtonO.Text = "" & ChrW(2963) & vbCr & "O"
+        ButtonP.Text = "" & ChrW(2986) & ChrW(3021) & vbCr & "P"
+        ButtonOem4.Text = "{"
+        ButtonOem6.Text = "}"
+        ButtonOem5.Text = "|"
+
+        ButtonA.Text = "" & ChrW(2950) & vbCr & "A"
+        ButtonS.Text = "" & ChrW(3000) & ChrW(3021) & vbCr & "S"
+        ButtonD.Text = "" & ChrW(2975) & ChrW(3021) & vbCr & "D"
+        ButtonF.Text = "" & ChrW(2986) & ChrW(3021) & vbCr & "F"
+        ButtonG.Text = "" & ChrW(2965) & ChrW(3021) & vbCr & "G"
+        ButtonH.Text = "" & ChrW(3001) & ChrW(3021) & vbCr & "H"
+        ButtonJ.Text = "" & ChrW(2972) & ChrW(3021) & vbCr & "J"
+        ButtonK.Text = "" & ChrW(2965) & ChrW(3021) & vbCr & "K"
+        ButtonL.Text = "" & ChrW(2995) & ChrW(3021) & vbCr & "L"
+        ButtonOem1.Text = ":"
+        ButtonOem7.Text = """"
+
+        ButtonZ.Text = "" & ChrW(2996) & ChrW(3021) & vbCr & "Z"
+        ButtonX.Text = "" & ChrW(2965) & ChrW(3021) & ChrW(2999) & ChrW(3021) & vbCr & "X"
+        ButtonC.Text = "" & ChrW(2970) & ChrW(3021) & vbCr & "C"
+        ButtonV.Text = "" & ChrW(2997) & ChrW(3021) & vbCr & "V"
+        ButtonB.Text = "" & ChrW(2986) & ChrW(3021) & vbCr & "B"
+        ButtonN.Text = "" & ChrW(2979) & ChrW(3021) & vbCr & "N"
+        ButtonM.Text = "" & ChrW(2990) & ChrW(3021) & vbCr & "M"
+        ButtonOemPeriod.Text = ">"
+        '-----------------------
+        ButtonOemComma.Text = "<"
+        ButtonOem2.Text = "?"
+    End Sub
+    Private Sub SetTamil99ButtonText()
+        ButtonOem3.Text = "`"
+        ButtonD1.Text = "1"
+        ButtonD2.Text = "2"
+        ButtonD3.Text = "3"
+        ButtonD4.Text = "4"
+        ButtonD5.Text = "5"
+        ButtonD6.Text = "6"
+        ButtonD7.Text = "7"
+        ButtonD8.Text = "8"
+        ButtonD9.Text = "9"
+        ButtonD0.Text = "0"
+        ButtonOemMinus.Text = "-"
+        ButtonOemPlus.Text = "="
+
+        ButtonQ.Text = "" & ChrW(2950)
+        ButtonW.Text = "" & ChrW(2952)
+        ButtonE.Text = "" & ChrW(2954)
+        ButtonR.Text = "" & ChrW(2960)
+        ButtonT.Text = "" & ChrW(2959)
+        ButtonY.Text = "" & ChrW(2995)
+        ButtonU.Text = "" & ChrW(2993)
+        ButtonI.Text = "" & ChrW(2985)
+        ButtonO.Text = "" & ChrW(2975)
+        ButtonP.Text = "" & ChrW(2979)
+        ButtonOem4.Text = "" & ChrW(2970)
+        ButtonOem6.Text = "" & ChrW(2974)
+        ButtonOem5.Text = "\"
+
+        ButtonA.Text = "" & ChrW(2949)
+        ButtonS.Text = "" & ChrW(2951)
+        ButtonD.Text = "" & ChrW(2953)
+        ButtonF.Text = "" & ChrW(3021)
+        ButtonG.Text = "" & ChrW(2958)
+        ButtonH.Text = "" & ChrW(2965)
+        ButtonJ.Text = "" & ChrW(2986)
+        ButtonK.Text = "" & ChrW(2990)
+        ButtonL.Text = "" & ChrW(2980)
+        ButtonOem1.Text = "" & ChrW(2984)
+        ButtonOem7.Text = "" & ChrW(2991)
+
+        ButtonZ.Text = "" & ChrW(2964)
+        ButtonX.Text = "" & ChrW(2963)
+        ButtonC.Text = "" & ChrW(2962)
+        ButtonV.Text = "" & ChrW(2997)
+        ButtonB.Text = "" & ChrW(2969)
+        ButtonN.Text = "" & ChrW(2994)
+        ButtonM.Text = "" & ChrW(2992)
+        ButtonOemPeriod.Text = "."
+        '-----------------------
+        ButtonOemComma.Text = ","
+        ButtonOem2.Text = "" & ChrW(2996)
+
+        ButtonSpace.Text = ""
+
+    End Sub
+    Private Sub SetTamil99ButtonText_Shift()
+        ButtonOem3.Text = "~"
+        ButtonD1.Text = "!"
+        ButtonD2.Text = "@"
+        ButtonD3.Text = "#"
+        ButtonD4.Text = "$"
+        ButtonD5.Text = "%"
+        ButtonD6.Text = "^"
+        ButtonD7.Text = "&&"
+        ButtonD8.Text = "*"
+        ButtonD9.Text = "("
+        ButtonD0.Text = ")"
+        ButtonOemMinus.Text = "_"
+        ButtonOemPlus.Text = "+"
+
+        ButtonQ.Text = "" & ChrW(3000)
+        ButtonW.Text = "" & ChrW(2999)
+        ButtonE.Text = "" & ChrW(2972)
+        ButtonR.Text = "" & ChrW(3001)
+        ButtonT.Text = "" & ChrW(2965) & ChrW(3021) & ChrW(2999)
+        ButtonY.Text = "" & ChrW(3000) & ChrW(3021) & ChrW(2992) & ChrW(3008)
+        ButtonU.Text = "U"
+        ButtonI.Text = "I"
+        ButtonO.Text = "O"
+        ButtonP.Text = "P"
+        ButtonOem4.Text = "{"
+        ButtonOem6.Text = "}"
+        ButtonOem5.Text = "|"
+
+        ButtonA.Text = "A"
+        ButtonS.Text = "S"
+        ButtonD.Text = "D"
+        ButtonF.Text = "" & ChrW(2947)
+        ButtonG.Text = "G"
+        ButtonH.Text = "H"
+        ButtonJ.Text = "J"
+        ButtonK.Text = "K"
+        ButtonL.Text = "L"
+        ButtonOem1.Text = ":"
+        ButtonOem7.Text = """"
+
+        ButtonZ.Text = "Z"
+        ButtonX.Text = "X"
+        ButtonC.Text = "C"
+        ButtonV.Text = "V"
+        ButtonB.Text = "B"
+        ButtonN.Text = "N"
+        ButtonM.Text = "M"
+        ButtonOemPeriod.Text = ">"
+        '-----------------------
+        ButtonOemComma.Text = "<"
+        ButtonOem2.Text = "?"
+    End Sub
+    Private Sub SetTamil99ButtonText_WithEnglish()
+        ButtonOem3.Text = "`"
+        ButtonD1.Text = "1"
+        ButtonD2.Text = "2"
+        ButtonD3.Text = "3"
+        ButtonD4.Text = "4"
+        ButtonD5.Text = "5"
+        ButtonD6.Text = "6"
+        ButtonD7.Text = "7"
+        ButtonD8.Text = "8"
+        ButtonD9.Text = "9"
+        ButtonD0.Text = "0"
+        ButtonOemMinus.Text = "-"
+        ButtonOemPlus.Text = "="
+
+        ButtonQ.Text = "" & ChrW(2950) & vbCr & "q"
+        ButtonW.Text = "" & ChrW(2952) & vbCr & "w"
+        ButtonE.Text = "" & ChrW(2954) & vbCr & "e"
+        ButtonR.Text = "" & ChrW(2960) & vbCr & "r"
+        ButtonT.Text = "" & ChrW(2959) & vbCr & "t"
+        ButtonY.Text = "" & ChrW(2995) & vbCr & "y"
+        ButtonU.Text = "" & ChrW(2993) & vbCr & "u"
+        ButtonI.Text = "" & ChrW(2985) & vbCr & "i"
+        ButtonO.Text = "" & ChrW(2975) & vbCr & "o"
+        ButtonP.Text = "" & ChrW(2979) & vbCr & "p"
+        ButtonOem4.Text = "" & ChrW(2970) & vbCr & "["
+        ButtonOem6.Text = "" & ChrW(2974) & vbCr & "]"
+        ButtonOem5.Text = "\"
+
+        ButtonA.Text = "" & ChrW(2949) & vbCr & "a"
+        ButtonS.Text = "" & ChrW(2951) & vbCr & "s"
+        ButtonD.Text = "" & ChrW(2953) & vbCr & "d"
+        ButtonF.Text = "" & ChrW(3021) & vbCr & "f"
+        ButtonG.Text = "" & ChrW(2958) & vbCr & "g"
+        ButtonH.Text = "" & ChrW(2965) & vbCr & "h"
+        ButtonJ.Text = "" & ChrW(2986) & vbCr & "j"
+        ButtonK.Text = "" & ChrW(2990) & vbCr & "k"
+        ButtonL.Text = "" & ChrW(2980) & vbCr & "l"
+        ButtonOem1.Text = "" & ChrW(2984) & vbCr & ";"
+        ButtonOem7.Text = "" & ChrW(2991) & vbCr & "'"
+
+        ButtonZ.Text = "" & ChrW(2964) & vbCr & "z"
+        ButtonX.Text = "" & ChrW(2963) & vbCr & "x"
+        ButtonC.Text = "" & ChrW(2962) & vbCr & "c"
+        ButtonV.Text = "" & ChrW(2997) & vbCr & "v"
+        ButtonB.Text = "" & ChrW(2969) & vbCr & "b"
+        ButtonN.Text = "" & ChrW(2994) & vbCr & "n"
+        ButtonM.Text = "" & ChrW(2992) & vbCr & "m"
+        ButtonOemPeriod.Text = "."
+        '-----------------------
+        ButtonOemComma.Text = ","
+        ButtonOem2.Text = "" & ChrW(2996) & vbCr & "/"
+    End Sub
+    Private Sub SetTamil99ButtonText_WithEnglish_Shift()
+        ButtonOem3.Text = "~"
+        ButtonD1.Text = "!"
+        ButtonD2.Text = "@"
+        ButtonD3.Text = "#"
+        ButtonD4.Text = "$"
+        ButtonD5.Text = "%"
+        ButtonD6.Text = "^"
+        ButtonD7.Text = "&&"
+        ButtonD8.Text = "*"
+        ButtonD9.Text = "("
+        ButtonD0.Text = ")"
+        ButtonOemMinus.Text = "_"
+        ButtonOemPlus.Text = "+"
+
+        ButtonQ.Text = "" & ChrW(3000) & vbCr & "Q"
+        ButtonW.Text = "" & ChrW(2999) & vbCr & "W"
+        ButtonE.Text = "" & ChrW(2972) & vbCr & "E"
+        ButtonR.Text = "" & ChrW(3001) & vbCr & "R"
+        ButtonT.Text = "" & ChrW(2965) & ChrW(3021) & ChrW(2999) & vbCr & "T"
+        ButtonY.Text = "" & ChrW(3000) & ChrW(3021) & ChrW(2992) & ChrW(3008) & vbCr & "Y"
+        ButtonU.Text = "U"
+        ButtonI.Text = "I"
+        ButtonO.Text = "O"
+        ButtonP.Text = "P"
+        ButtonOem4.Text = "{"
+        ButtonOem6.Text = "}"
+        ButtonOem5.Text = "|"
+
+        ButtonA.Text = "A"
+        ButtonS.Text = "S"
+        ButtonD.Text = "D"
+        ButtonF.Text = "" & ChrW(2947) & vbCr & "F"
+        ButtonG.Text = "G"
+        ButtonH.Text = "H"
+        ButtonJ.Text = "J"
+        ButtonK.Text = "K"
+        ButtonL.Text = "L"
+        ButtonOem1.Text = ":"
+        ButtonOem7.Text = """"
+
+        ButtonZ.Text = "Z"
+        ButtonX.Text = "X"
+        ButtonC.Text = "C"
+        ButtonV.Text = "V"
+        ButtonB.Text = "B"
+        ButtonN.Text = "N"
+        ButtonM.Text = "M"
+        ButtonOemPeriod.Text = ">"
+        '-----------------------
+        ButtonOemComma.Text = "<"
+        ButtonOem2.Text = "?"
+    End Sub
+
+    ''' <summary>
+    ''' Shows the labels of the layout OnScreenKeyboard names (1 Phonetic, 2 Typewriter, 3 Tamil99),
+    ''' the shifted set while Shift is latched, with the English keys when mnuEnglishKeys is checked.
+    ''' </summary>
+    Public Sub SetKeyboard()
+
+        Select Case OnScreenKeyboard
+            Case 1 'Phonetic
+
+                If Shift Then
+                    If mnuEnglishKeys.Checked Then SetPhoneticButtonText_WithEnglish_Shift() Else SetPhoneticButtonText_Shift()
+                Else
+                    If mnuEnglishKeys.Checked Then SetPhoneticButtonText_WithEnglish() Else SetPhoneticButtonText()
+                End If
+
+            Case 2 'Typewriter
+
+                If Shift Then
+                    If mnuEnglishKeys.Checked Then SetTypewriterButtonText_WithEnglish_Shift() Else SetTypewriterButtonText_Shift()
+                Else
+                    If mnuEnglishKeys.Checked Then SetTypewriterButtonText_WithEnglish() Else SetTypewriterButtonText()
+                End If
+
+            Case 3 'Tamil99
+
+                If Shift Then
+                    If mnuEnglishKeys.Checked Then SetTamil99ButtonText_WithEnglish_Shift() Else SetTamil99ButtonText_Shift()
+                Else
+                    If mnuEnglishKeys.Checked Then SetTamil99ButtonText_WithEnglish() Else SetTamil99ButtonText()
+                End If
+
+        End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' The hook is installed last, once the labels are set. Its delegate is kept in HookProc, because
+    ''' the hook holds only a pointer to it.
+    ''' </summary>
+    Private Sub frmKeyboard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Me.Icon = My.Resources.LanrorixIcon
+
+        mnuMenu.Renderer = New frmeeZeeTamil.MyRenderer
+
+        SetButtonTag()
+        SetKeyboard()
+
+        Me.TopMost = True
+
+        Me.mnuClose.ToolTipText = "Closes this keyboard and returns to start screen"
+        Me.mnuTextSize.ToolTipText = "Sets the text size of Keyboard Buttons"
+        Me.mnuBold.ToolTipText = "Sets Keyboard Buttons text to Bold"
+
+        HookProc = AddressOf HookCallback
+        HookID = SetWindowsHookEx(WH_KEYBOARD_LL, HookProc, Marshal.GetHINSTANCE(GetType(frmKeyboard).Module), 0)
+        KeyFlag = True
+
+        SetWindowTypingMode(Me.Handle)
+        TypingMode = True
+
+    End Sub
+
+    ''' <summary>
+    ''' Removes the hook (a latched shift is let go first), resets the start screen's keyboard choice
+    ''' when it still points here, and shows the start screen again if it is hidden.
+    ''' </summary>
+    Private Sub frmKeyboard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        If Shift Then SetShift(False)
+
+        KeyFlag = False
+        UnhookWindowsHookEx(HookID)
+        HookID = IntPtr.Zero
+
+        If OnScreenKeyboard = 1 Or OnScreenKeyboard = 2 Or OnScreenKeyboard = 3 Then
+            frmStartScreen.cbOnscreenKeyboard.SelectedIndex = 0
+        End If
+
+        If Not frmStartScreen.Visible Then
+            frmStartScreen.cmLeftShowWindow.PerformClick()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' A key button types its Tag key as the hook retypes a physical key: KeyFlag is dropped so the
+    ''' hook lets the injected pair pass, and the latched modifiers are let go after the key.
+    ''' </summary>
+    Private Sub ButtonA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonA.Click, ButtonB.Click, ButtonC.Click, ButtonD.Click, ButtonE.Click, ButtonF.Click, ButtonG.Click, ButtonH.Click, ButtonI.Click, ButtonJ.Click, ButtonK.Click, ButtonL.Click, ButtonM.Click, ButtonN.Click, ButtonO.Click, ButtonP.Click, ButtonQ.Click, ButtonR.Click, ButtonS.Click, ButtonT.Click, ButtonU.Click, ButtonV.Click, ButtonW.Click, ButtonX.Click, ButtonY.Click, ButtonZ.Click, ButtonD0.Click, ButtonD1.Click, ButtonD2.Click, ButtonD3.Click, ButtonD4.Click, ButtonD5.Click, ButtonD6.Click, ButtonD7.Click, ButtonD8.Click, ButtonD9.Click, ButtonOem1.Click, ButtonOem2.Click, ButtonOem3.Click, ButtonOem4.Click, ButtonOem5.Click, ButtonOem6.Click, ButtonOem7.Click, ButtonOemMinus.Click, ButtonOemPlus.Click, ButtonOemComma.Click, ButtonOemPeriod.Click, ButtonSpace.Click, ButtonBackSpace.Click, ButtonEnter.Click, ButtonTab.Click
+
+        KeyFlag = False
+        Keybd_event(sender.Tag, &H45, 1, 0)
+        Keybd_event(sender.Tag, &H45, 3, 0)
+        KeyFlag = True
+
+        If Shift Then SetShift(False)
+
+        If AltState Then
+            AltState = False
+            SetModifierLook(ButtonLMenu, ButtonRMenu, False)
+            KeyFlag = False
+            Keybd_event(18, &H45, 3, 0)
+            KeyFlag = True
+        End If
+
+        If ControlState Then
+            ControlState = False
+            SetModifierLook(ButtonLControlKey, ButtonRControlKey, False)
+            KeyFlag = False
+            Keybd_event(17, &H45, 3, 0)
+            KeyFlag = True
+        End If
+
+    End Sub
+    Private Sub ButtonA_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonA.MouseDown, ButtonB.MouseDown, ButtonC.MouseDown, ButtonD.MouseDown, ButtonE.MouseDown, ButtonF.MouseDown, ButtonG.MouseDown, ButtonH.MouseDown, ButtonI.MouseDown, ButtonJ.MouseDown, ButtonK.MouseDown, ButtonL.MouseDown, ButtonM.MouseDown, ButtonN.MouseDown, ButtonO.MouseDown, ButtonP.MouseDown, ButtonQ.MouseDown, ButtonR.MouseDown, ButtonS.MouseDown, ButtonT.MouseDown, ButtonU.MouseDown, ButtonV.MouseDown, ButtonW.MouseDown, ButtonX.MouseDown, ButtonY.MouseDown, ButtonZ.MouseDown, ButtonD0.MouseDown, ButtonD1.MouseDown, ButtonD2.MouseDown, ButtonD3.MouseDown, ButtonD4.MouseDown, ButtonD5.MouseDown, ButtonD6.MouseDown, ButtonD7.MouseDown, ButtonD8.MouseDown, ButtonD9.MouseDown, ButtonOem1.MouseDown, ButtonOem2.MouseDown, ButtonOem3.MouseDown, ButtonOem4.MouseDown, ButtonOem5.MouseDown, ButtonOem6.MouseDown, ButtonOem7.MouseDown, ButtonOemMinus.MouseDown, ButtonOemPlus.MouseDown, ButtonOemComma.MouseDown, ButtonOemPeriod.MouseDown, ButtonSpace.MouseDown, ButtonBackSpace.MouseDown, ButtonEnter.MouseDown, ButtonTab.MouseDown
+
+        ' A pressed key's background turns white, so its text turns black to stay readable.
+        sender.ForeColor = Color.Black
+
+    End Sub
+    Private Sub ButtonA_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonA.MouseUp, ButtonB.MouseUp, ButtonC.MouseUp, ButtonD.MouseUp, ButtonE.MouseUp, ButtonF.MouseUp, ButtonG.MouseUp, ButtonH.MouseUp, ButtonI.MouseUp, ButtonJ.MouseUp, ButtonK.MouseUp, ButtonL.MouseUp, ButtonM.MouseUp, ButtonN.MouseUp, ButtonO.MouseUp, ButtonP.MouseUp, ButtonQ.MouseUp, ButtonR.MouseUp, ButtonS.MouseUp, ButtonT.MouseUp, ButtonU.MouseUp, ButtonV.MouseUp, ButtonW.MouseUp, ButtonX.MouseUp, ButtonY.MouseUp, ButtonZ.MouseUp, ButtonD0.MouseUp, ButtonD1.MouseUp, ButtonD2.MouseUp, ButtonD3.MouseUp, ButtonD4.MouseUp, ButtonD5.MouseUp, ButtonD6.MouseUp, ButtonD7.MouseUp, ButtonD8.MouseUp, ButtonD9.MouseUp, ButtonOem1.MouseUp, ButtonOem2.MouseUp, ButtonOem3.MouseUp, ButtonOem4.MouseUp, ButtonOem5.MouseUp, ButtonOem6.MouseUp, ButtonOem7.MouseUp, ButtonOemMinus.MouseUp, ButtonOemPlus.MouseUp, ButtonOemComma.MouseUp, ButtonOemPeriod.MouseUp, ButtonSpace.MouseUp, ButtonBackSpace.MouseUp, ButtonEnter.MouseUp, ButtonTab.MouseUp
+
+        sender.ForeColor = Color.White
+
+    End Sub
+
+    ''' <summary>
+    ''' Caps Lock toggles as the physical key does: the state and colours flip, and the key goes on to
+    ''' the system, which toggles caps lock itself.
+    ''' </summary>
+    Private Sub ButtonCapsLock_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonCapsLock.MouseDown
+
+        CapsLockState = Not CapsLockState
+        SetModifierLook(ButtonCapsLock, ButtonCapsLock, CapsLockState)
+
+        KeyFlag = False
+        Keybd_event(20, &H45, 1, 0)
+        Keybd_event(20, &H45, 3, 0)
+        KeyFlag = True
+
+    End Sub
+
+    ''' <summary>
+    ''' The first press latches shift for the next key, as a held shift key does; a second press lets
+    ''' it go.
+    ''' </summary>
+    Private Sub ButtonLShift_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonLShift.MouseDown
+
+        SetShift(Not Shift)
+
+    End Sub
+
+    ''' <summary>
+    ''' Latches (shift key down) or lets go (shift key up), with the colours and labels the hook gives.
+    ''' </summary>
+    Private Sub SetShift(ByVal Latched As Boolean)
+
+        Shift = Latched
+        SetModifierLook(ButtonLShift, ButtonRShift, Latched)
+        SetKeyboard()
+
+        KeyFlag = False
+        Keybd_event(16, &H45, IIf(Latched, 1, 3), 0)
+        KeyFlag = True
+
+    End Sub
+
+    ''' <summary>
+    ''' White is the latched look of a modifier pair, the dark colours its idle look.
+    ''' </summary>
+    Private Sub SetModifierLook(ByVal LeftKey As Button, ByVal RightKey As Button, ByVal Latched As Boolean)
+
+        For Each b As Button In New Button() {LeftKey, RightKey}
+            If Latched Then
+                b.BackColor = Color.White
+                b.FlatAppearance.MouseOverBackColor = Color.White
+                b.ForeColor = Color.Black
+            Else
+                b.BackColor = Color.FromArgb(48, 47, 55)
+                b.FlatAppearance.MouseOverBackColor = Color.FromArgb(98, 97, 103)
+                b.ForeColor = Color.White
+            End If
+        Next
+
+    End Sub
+
+    Private Sub mnuFILE_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFILE.MouseEnter, mnuVIEW.MouseEnter, mnuWINDOW.MouseEnter, mnuHELP.MouseEnter
+
+        Me.mnuFILE.ForeColor = Color.White
+        Me.mnuVIEW.ForeColor = Color.White
+        Me.mnuWINDOW.ForeColor = Color.White
+        Me.mnuHELP.ForeColor = Color.White
+
+    End Sub
+    Private Sub mnuFILE_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFILE.MouseLeave, mnuVIEW.MouseLeave, mnuWINDOW.MouseLeave, mnuHELP.MouseLeave
+
+        Me.mnuFILE.ForeColor = Color.Gray
+        Me.mnuVIEW.ForeColor = Color.Gray
+        Me.mnuWINDOW.ForeColor = Color.Gray
+        Me.mnuHELP.ForeColor = Color.Gray
+
+    End Sub
+    Private Sub mnuClose_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBold.MouseEnter, mnuLarge.MouseEnter, mnuMedium.MouseEnter, mnuSmall.MouseEnter, mnuTextSize.MouseEnter, mnuClose.MouseEnter
+
+        sender.forecolor = Color.White
+
+    End Sub
+    Private Sub mnuClose_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBold.MouseLeave, mnuLarge.MouseLeave, mnuMedium.MouseLeave, mnuSmall.MouseLeave, mnuTextSize.MouseLeave, mnuClose.MouseLeave
+
+        sender.forecolor = Color.Black
+
+    End Sub
+    Private Sub mnuBold_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBold.Click
+
+        ' CheckOnClick has already toggled Checked before Click fires, so this reads the new
+        ' state.
+        SetButtonFont(ButtonA.Font.Name, CType(ButtonA.Font.Size, Integer), mnuBold.Checked)
+
+    End Sub
+    ''' <summary>
+    ''' Each size item's Tag holds its point size as text. All three are cleared and the sender is
+    ''' checked again, so they act as one choice.
+    ''' </summary>
+    Private Sub mnuSmall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSmall.Click, mnuMedium.Click, mnuLarge.Click
+
+        SetButtonFont(ButtonA.Font.Name, CType(sender.tag, Integer), mnuBold.Checked)
+
+        Me.mnuSmall.Checked = False
+        Me.mnuMedium.Checked = False
+        Me.mnuLarge.Checked = False
+
+        sender.checked = True
+
+    End Sub
+    ''' <summary>
+    ''' Every key of PanelKeys gets the same font.
+    ''' </summary>
+    Private Sub SetButtonFont(ByVal FontName As String, ByVal sz As Integer, ByVal BoldText As Boolean)
+
+        Try
+
+            Dim fnt As Font
+
+            If BoldText Then
+                fnt = New Font(FontName, sz, FontStyle.Bold)
+            Else
+                fnt = New Font(FontName, sz)
+            End If
+
+            Dim ctrl As Button
+
+            For Each ctrl In Me.PanelKeys.Controls
+                ctrl.Font = fnt
+            Next
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+
+    End Sub
+    Private Sub mnuClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClose.Click
+
+        Me.Close()
 
     End Sub
 
