@@ -124,8 +124,9 @@ Public Module KeyboardDriver
 
     ''' <summary>
     ''' Adds a vowel sign or the pulli to the word. After a consonant it joins it. Elsewhere, with
-    ''' auto-correct on, a sign typed on a letter that already has one takes its place, a vowel sign
-    ''' with no consonant becomes its vowel, and a pulli with nothing to sit on is dropped.
+    ''' auto-correct on, a sign typed on a letter that already has one takes its place, ா after அ
+    ''' makes ஆ, another vowel sign with no consonant becomes its vowel, and a pulli with nothing to
+    ''' sit on is dropped.
     ''' </summary>
     Friend Sub AddSign(ByVal Word As System.Text.StringBuilder, ByVal Sign As Char, ByVal AutoCorrect As Boolean)
         Dim Last As Char = If(Word.Length > 0, Word(Word.Length - 1), Nothing)
@@ -133,6 +134,8 @@ Public Module KeyboardDriver
             Word.Append(Sign)
         ElseIf IsSign(Last) AndAlso Word.Length > 1 AndAlso IsConsonant(Word(Word.Length - 2)) Then
             Word(Word.Length - 1) = Sign
+        ElseIf Last = "அ"c AndAlso Sign = "ா"c Then
+            Word(Word.Length - 1) = "ஆ"c
         ElseIf VowelOf(Sign) IsNot Nothing Then
             Word.Append(VowelOf(Sign))
         End If

@@ -90,7 +90,7 @@ End Class
 ''' <summary>
 ''' The Tamil typewriter layout, as frmKeyboard's SetTypewriterButtonText* label its keys. The signs
 ''' ெ ே ை are typed before their consonant, as on the typewriter, and so is the pulli unless
-''' PulliAfter; ா after கெ/கே makes கொ/கோ, and ள after கெ makes கௌ.
+''' PulliAfter; ா after கெ/கே makes கொ/கோ, and ள after கெ makes கௌ (after ஒ, ஔ).
 ''' </summary>
 Friend Class TypewriterLayout
     Inherits Layout
@@ -125,6 +125,8 @@ Friend Class TypewriterLayout
                 Word(n - 1) = If(Last = "ெ"c, "ொ"c, "ோ"c)
             ElseIf Text = "ள" AndAlso Signed AndAlso Last = "ெ"c Then
                 Word(n - 1) = "ௌ"c
+            ElseIf Text = "ள" AndAlso Last = "ஒ"c Then
+                Word(n - 1) = "ஔ"c
             ElseIf IsConsonant(Text(0)) AndAlso IsConsonant(Text(Text.Length - 1)) AndAlso n > 1 AndAlso Word(n - 2) = Pending Then
                 ' The consonant the sign (or pulli) typed before it was waiting for.
                 Word.Length -= 2
