@@ -1456,6 +1456,10 @@ Partial Public Class frmKeyboard
         SetButtonTag()
         SetKeyboard()
 
+        ' The hook flips CapsLockState on each press, so it starts from the system's state.
+        CapsLockState = My.Computer.Keyboard.CapsLock
+        SetModifierLook(ButtonCapsLock, ButtonCapsLock, CapsLockState)
+
         Me.TopMost = True
 
         Me.mnuClose.ToolTipText = "Closes this keyboard and returns to start screen"
