@@ -29,11 +29,13 @@ Partial Public Class frmMaatri
             ' unchanged.
             ChrCode = AscW(Source.Substring(CInt(pos), 1)) ' Get character code from string
             ' The ranges are disjoint, so case order does not affect the result. Codes in the
-            ' gaps, such as 57608 to 57727 or 57841, pass through unchanged.
+            ' gaps, such as 57613 to 57727 or 57841, pass through unchanged.
             Select Case ChrCode ''Vowel modifiers
                 Case 57600 To 57607 ''Moves infront of consonent (1,2)
                     ' 57600 gives 3059 (U+0BF3) and 57607 gives 3066 (U+0BFA).
                     str += ChrW(ChrCode - 54541)
+                Case 57612
+                    str += "ௐ"
                 Case 57728 To 57740 ''Goes behind prev charachter (1)
                     ' 57728 gives 3046 (U+0BE6) and 57740 gives 3058 (U+0BF2).
                     str += ChrW(ChrCode - 54682)

@@ -294,10 +294,9 @@ Partial Public Class frmMaatri
                     IntCharNext = AscW(Source.Substring(i + 1, 1))
                     Select Case IntCharNext
                         Case Is = 3021
-                            ' Both lookups run before the comparison, because And does not
-                            ' short-circuit. A match maps all four characters to 58253, directly
-                            ' after the last ksha code.
-                            If AscW(Source.Substring(i + 2, 1)) = 2992 And AscW(Source.Substring(i + 3, 1)) = 3008 Then
+                            ' AndAlso reads the fourth character only when the third is ர. A match
+                            ' maps all four characters to 58253, directly after the last ksha code.
+                            If AscW(Source.Substring(i + 2, 1)) = 2992 AndAlso AscW(Source.Substring(i + 3, 1)) = 3008 Then
                                 TACE16Code &= ChrW(58253) : i = i + 3
                             Else
                                 ' Only 3000 plus virama is merged, and the rest of the sequence is

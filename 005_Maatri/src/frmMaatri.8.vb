@@ -16,18 +16,6 @@ Partial Public Class frmMaatri
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Win32 message: wParam 0 stops the window repainting and 1 lets it repaint again.
-    ''' </summary>
-    Private Const WM_SETREDRAW As Int32 = 11
-    <System.Runtime.InteropServices.DllImport("user32.dll", SetLastError:=True)> Public Shared Function SendMessage( _
-    ByVal hWnd As IntPtr, _
-    ByVal Msg As Integer, _
-    ByVal wParam As IntPtr, _
-    ByVal lParam As IntPtr _
-) As IntPtr
-    End Function
-    Private Delegate Sub OpenThreadDelegate()
-    ''' <summary>
     ''' Started on a background thread, but it immediately re-runs itself on the UI thread through
     ''' Invoke. The dialog, Word automation and paste all happen on the UI thread while the worker
     ''' waits.
@@ -107,8 +95,6 @@ Partial Public Class frmMaatri
         mnuSplitVertical.Checked = False
     End Sub
 
-    Private Delegate Sub SetStatusTextDelegate(ByVal statustext As String)
-
     Private Sub SetStatusText(ByVal statustext As String)
         ' WinForms controls may only be changed on the thread that created them. Called from a
         ' worker, each of these helpers re-invokes itself on the UI thread and blocks until that
@@ -120,8 +106,6 @@ Partial Public Class frmMaatri
         End If
     End Sub
 
-    Private Delegate Sub ProcessVisibleDelegate(ByVal provis As Boolean)
-
 
     Private Sub ProcessVisible(ByVal provis As Boolean)
         If Me.InvokeRequired Then
@@ -130,8 +114,6 @@ Partial Public Class frmMaatri
             tspProcess.Visible = provis
         End If
     End Sub
-
-    Private Delegate Sub SetConvertFileDelegate()
 
     Private Sub SetConvertFile()
         If rtxtConvert.InvokeRequired Then
@@ -143,11 +125,6 @@ Partial Public Class frmMaatri
         End If
     End Sub
 
-    ''' <summary>
-    ''' Byte is enough for 0 to 100 percent; CByte throws for values outside 0 to 255.
-    ''' </summary>
-    Private Delegate Sub SetProcessValuedelegate(ByVal pv As Byte)
-
     Private Sub SetProcessValue(ByVal pv As Byte)
         If Me.InvokeRequired Then
             Me.Invoke(New SetProcessValuedelegate(AddressOf SetProcessValue), pv)
@@ -155,8 +132,6 @@ Partial Public Class frmMaatri
             tspProcess.Value = pv
         End If
     End Sub
-
-    Private Delegate Sub RefreshStatusDelegate()
 
     Private Sub RefreshStatus()
         If Me.InvokeRequired Then
@@ -281,7 +256,7 @@ Partial Public Class frmMaatri
             Dim slco As Integer = AscW(rtxtdummy.Text.Substring(i, 1))
             'find the local chars
             If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtdummy.TextLength - 1 Then
-                rtbdummy.Select(m, i - m)
+                rtxtdummy.Select(m, i - m)
                 m = i + 1
                 For j As Integer = k To rtbdummy.TextLength - 1
                     Dim slcs As Integer = AscW(rtbdummy.Text.Substring(j, 1))
@@ -347,11 +322,11 @@ Partial Public Class frmMaatri
     ''' unchanged.
     ''' </summary>
     Private Sub tsbtnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnConvert.Click, mnuConvertNow.Click
-        ' Same encoding: the text is copied unchanged, and formatting follows tsbFormat. Other
-        ' pairs use tcbAutoFormat.
+        ' Same encoding: the text is copied unchanged, and formatting follows tcbAutoFormat as
+        ' for the other pairs.
         If tscboFrom.SelectedIndex = tscboTo.SelectedIndex Then
             rtxtConvert.Text = rtxtSource.Text
-            If tsbFormat.Checked Then
+            If tcbAutoFormat.Checked Then
                 rtxtConvert.UseWaitCursor = True
                 ' Painting of the converted pane is suspended while both selections are reset.
                 ' FormatAsSource only saves the temp files and starts the worker, so redraw

@@ -141,12 +141,28 @@ Partial Public Class frmMaatri
         Me.Close()
     End Sub
 
-    Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCut.Click, tsCut.Click
+    Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCut.Click, tsCut.Click, cmSCut.Click
         ' The source selection wins even if the converted box has focus.
         If rtxtSource.SelectionLength <> 0 Then
             rtxtSource.Cut()
         ElseIf rtxtConvert.SelectionLength <> 0 Then
             rtxtConvert.Cut()
+        End If
+    End Sub
+
+    Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCopy.Click, tsCopy.Click, cmSCopy.Click
+        If rtxtSource.SelectionLength <> 0 Then
+            rtxtSource.Copy()
+        ElseIf rtxtConvert.SelectionLength <> 0 Then
+            rtxtConvert.Copy()
+        End If
+    End Sub
+
+    Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPaste.Click, tsPaste.Click, cmSPaste.Click
+        If rtxtSource.Focused Then
+            rtxtSource.Paste()
+        ElseIf rtxtConvert.Focused Then
+            rtxtConvert.Paste()
         End If
     End Sub
 
