@@ -1,0 +1,112 @@
+Imports System.IO
+Imports System.IO.Compression
+Imports Maatri
+Imports Xunit
+
+Public Class MaatriTests
+    Implements IDisposable
+    Private ReadOnly f As New frmMaatri
+
+    Public Sub New()
+        f.Show()
+        f.tcbAutoFormat.Checked = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+
+    ' Lets the form's threads marshal onto this (the form's) thread until done is true.
+    Private Shared Sub Pump(ByVal done As Func(Of Boolean))
+        Dim t = Stopwatch.StartNew()
+        While Not done() AndAlso t.ElapsedMilliseconds < 15000
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ' Answers the next file dialog the way a user does: the path into its focused name box, then Open/Save.
+    Private Shared Sub AnswerFileDialog(ByVal path As String)
+        Dim tm As New Timer With {.Interval = 500}
+        AddHandler tm.Tick, Sub()
+                                If Application.OpenForms.Count < 2 Then Return
+                                tm.Stop()
+                                Dim dlg = Application.OpenForms(1)
+                                dlg.ActiveControl.Text = path
+                                dlg.AcceptButton.PerformClick()
+                            End Sub
+        tm.Start()
+    End Sub
+
+    Private Sub Open(ByVal path As String, ByVal filterIndex As Integer)
+        f.OpenFileDialog.FilterIndex = filterIndex
+        AnswerFileDialog(path)
+        f.mnuOpen.PerformClick()
+        Pump(Function() f.rtxtSource.TextLength > 0)
+    End Sub
+
+    Private Sub Convert(ByVal fromIndex As Integer, ByVal toIndex As Integer, ByVal text As String)
+        f.tscboFrom.SelectedIndex = fromIndex
+        f.tscboTo.SelectedIndex = toIndex
+        f.rtxtSource.Text = text
+        f.tsbtnConvert.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub OpenTxtFillsSourcePane()
+        Dim path = IO.Path.GetTempFileName() & ".txt"
+        File.WriteAllText(path, "தமிழ் text")
+        Open(path, 1)
+        Assert.Equal("தமிழ் text", f.rtxtSource.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OpenDocxFillsSourcePaneThroughWord()
+        Dim path = IO.Path.GetTempFileName() & ".docx"
+        Using zip = ZipFile.Open(path, ZipArchiveMode.Create)
+            Using w As New StreamWriter(zip.CreateEntry("word/document.xml").Open())
+                w.Write("<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body>" &
+                        "<w:p><w:r><w:t>தமிழ்</w:t></w:r></w:p><w:p><w:r><w:t>two</w:t></w:r></w:p></w:body></w:document>")
+            End Using
+        End Using
+        Open(path, 4)
+        Assert.Equal("தமிழ்" & vbLf & "two", f.rtxtSource.Text)
+    End Sub
+
+    ' Save writes a .txt as UTF-16 (UnicodePlainText).
+    <Fact>
+    Public Sub SaveTxtWritesTheConvertedPane()
+        Dim path = IO.Path.GetTempFileName() & ".txt"
+        f.rtxtConvert.Text = "வணக்கம்"
+        f.SaveFileDialog.FilterIndex = 1
+        AnswerFileDialog(path)
+        f.mnuSave.PerformClick()
+        Pump(Function() File.Exists(path))
+        Assert.Equal("வணக்கம்", File.ReadAllText(path, Text.Encoding.Unicode))
+    End Sub
+
+    <Fact>
+    Public Sub ConvertTamToUnicode()
+        Convert(5, 0, ChrW(220) & ChrW(170) & ChrW(232) & ChrW(163) & ChrW(8250) & ChrW(255))
+        Assert.Equal("அகொழ்ஸ்ரீ ", f.rtxtConvert.Text)
+    End Sub
+
+    ' Ends in ஸ் and holds ௐ, which UnicodetoTACE16 writes as 57612.
+    <Fact>
+    Public Sub ConvertUnicodeToTace16AndBack()
+        Convert(0, 1, "ௐ நமஸ்")
+        Convert(1, 0, f.rtxtConvert.Text)
+        Assert.Equal("ௐ நமஸ் ", f.rtxtConvert.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CopyThenPasteIntoConvertedPane()
+        f.rtxtSource.Text = "Maatri text"
+        f.rtxtSource.Select(0, 6)
+        f.mnuCopy.PerformClick()
+        f.rtxtConvert.Focus()
+        f.tsPaste.PerformClick()
+        ' Mono's paste of rich text ends it with a paragraph mark.
+        Assert.Equal("Maatri", f.rtxtConvert.Text.TrimEnd())
+    End Sub
+End Class
