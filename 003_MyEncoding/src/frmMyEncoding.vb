@@ -818,13 +818,13 @@ Public Class frmMyEncoding
 
         ' The companion program is offered a restart only if it is running and an encoding was
         ' saved, imported or deleted in this session.
-        If Process.GetProcessesByName("Lanrorix Tamil").Count > 0 And EncodingAddedorDeleted Then
+        If Process.GetProcessesByName("CyvoRia").Count > 0 And EncodingAddedorDeleted Then
             Dim res As MsgBoxResult = MsgBox("Lanrorix Tamil is running now." & vbCrLf & "It needs to be closed and reopen for My Encoding changes to take effect." & vbCrLf & "Do you wish to close and restart Lanrorix Tamil", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)
             If res = MsgBoxResult.Yes Then
                 ' The executable path is read before CloseMainWindow, while the process is still
                 ' available.
-                Dim path As String = Process.GetProcessesByName("Lanrorix Tamil")(0).MainModule.FileName
-                Process.GetProcessesByName("Lanrorix Tamil")(0).CloseMainWindow()
+                Dim path As String = Process.GetProcessesByName("CyvoRia")(0).MainModule.FileName
+                Process.GetProcessesByName("CyvoRia")(0).CloseMainWindow()
                 Try
                     'Using Graceful Exit and ReStart
                     Dim restart As New Process()
