@@ -9,7 +9,7 @@ Namespace Global.MvBasic
         Public Event CheckedChanged As EventHandler
 
         Public Sub New()
-            MyBase.New(New CheckBox With {.AutoSize = True})
+            MyBase.New(New CheckBox)
             AddHandler CheckBox.CheckedChanged, AddressOf OnCheckedChanged
         End Sub
 

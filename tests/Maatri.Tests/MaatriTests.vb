@@ -99,6 +99,19 @@ Public Class MaatriTests
         Assert.Equal("ௐ நமஸ் ", f.rtxtConvert.Text)
     End Sub
 
+    ' Auto Format copies the source's formatting word by word, also when From and To are the same.
+    <Fact>
+    Public Sub AutoFormatOnSameEncodingCopiesTheFormatting()
+        f.tcbAutoFormat.Checked = True
+        Convert(0, 0, "plain red")
+        f.rtxtSource.Select(6, 3)
+        f.rtxtSource.SelectionColor = Color.Red
+        f.tsbtnConvert.PerformClick()
+        Pump(Function() f.rtxtConvert.Rtf.Contains("\red255") AndAlso Not f.tspProcess.Visible)
+        f.rtxtConvert.Select(6, 3)
+        Assert.Equal(Color.Red.ToArgb(), f.rtxtConvert.SelectionColor.ToArgb())
+    End Sub
+
     <Fact>
     Public Sub CopyThenPasteIntoConvertedPane()
         f.rtxtSource.Text = "Maatri text"
