@@ -70,11 +70,11 @@ Friend Class MyEncodingGlyphs
 
 End Class
 
-''' <summary>Phonetic layout, typing a user encoding; InstallHook takes its .enc file.</summary>
-Public Class My_Phonetic
+''' <summary>A driver typing a user encoding; InstallHook takes its .enc file.</summary>
+Public MustInherit Class MyEncodingDriver
     Inherits TamilDriver
-    Public Sub New()
-        MyBase.New(New PhoneticLayout, Nothing)
+    Friend Sub New(ByVal Layout As Layout)
+        MyBase.New(Layout, Nothing)
     End Sub
     ''' <summary>A file that is not a MyEncoding file is refused: no hook, keys stay English.</summary>
     Public Overloads Sub InstallHook(ByVal Path As String)
@@ -85,17 +85,18 @@ Public Class My_Phonetic
     End Sub
 End Class
 
-''' <summary>Typewriter layout, typing a user encoding; InstallHook takes its .enc file.</summary>
-Public Class My_Typewriter
-    Inherits TamilDriver
+''' <summary>Phonetic layout, typing a user encoding.</summary>
+Public Class My_Phonetic
+    Inherits MyEncodingDriver
     Public Sub New()
-        MyBase.New(New TypewriterLayout(False), Nothing)
+        MyBase.New(New PhoneticLayout)
     End Sub
-    ''' <summary>A file that is not a MyEncoding file is refused: no hook, keys stay English.</summary>
-    Public Overloads Sub InstallHook(ByVal Path As String)
-        Dim Glyphs As MyEncodingGlyphs = MyEncodingGlyphs.Read(Path)
-        If Glyphs Is Nothing Then Exit Sub
-        Encoder = AddressOf Glyphs.Encode
-        InstallHook()
+End Class
+
+''' <summary>Typewriter layout, typing a user encoding.</summary>
+Public Class My_Typewriter
+    Inherits MyEncodingDriver
+    Public Sub New()
+        MyBase.New(New TypewriterLayout(False))
     End Sub
 End Class
