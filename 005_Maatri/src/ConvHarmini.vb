@@ -20,71 +20,21 @@ Namespace Harmini
         Private ReadOnly WithU() As String = {"F", "", "R", "", "L", "Z", "J", "E", "G", "K", "A", "U", "Y", "T", "O", "S", "W", "D", "", "", "", ""}
         Private ReadOnly WithUU() As String = {"$", "", "#", "", "^", "Zh", "Jh", "Eh", "G+", "%", "A+", "&", "Yh", "T+", "*", "Sh", "Wh", "Dh", "", "", "", ""}
 
+        ' The table of the conversion from Unicode, on the code lists above (Bare one code a
+        ' character). Lone: the vowels and ஃ, the signs that follow no consonant of the chart, and
+        ' the comma; everything else, including Latin text and digits, is copied through.
+        Private ReadOnly Table As New FontTable With {
+            .Consonants = Consonants, .Bare = Bare.Select(Function(Code) CStr(Code)).ToArray(),
+            .WithI = WithI, .WithII = WithII, .WithU = WithU, .WithUU = WithUU,
+            .SignVirama = ";", .SignAA = "h", .SignI = "p", .SignII = "P", .SignU = "{", .SignUU = "_",
+            .PrefixE = "n", .PrefixEE = "N", .PrefixAI = "i", .AuMark = "s", .Shree = "=",
+            .Lone = New Dictionary(Of Integer, String) From {
+                {2949, "m"}, {2950, "M"}, {2951, ","}, {2952, "<"}, {2953, "c"}, {2954, "C"}, {2958, "v"},
+                {2959, "V"}, {2960, "I"}, {2962, "x"}, {2963, "X"}, {2964, "xs"}, {2947, "/"},
+                {3021, ";"}, {3006, "h"}, {3007, "p"}, {3008, "P"}, {3009, "{"}, {3010, "_"}, {44, ">"}}}
+
         Public Function UnicodetoTharmini(ByVal Source As String) As String
-            Dim TharminiCode As String = ""
-            Dim IntCode As Integer
-            Dim Letter As Integer
-            Dim i As Integer
-
-            ' The body advances i past the marks it joins to a consonant, and Next adds one more.
-            For i = 0 To Source.Length - 1
-                IntCode = AscW(Source.Chars(i))
-                Letter = Consonants.IndexOf(Source.Chars(i))
-                ' ஸ்ரீ is one code: i + 3 and the loop step consume its four characters.
-                If IntCode = 3000 AndAlso CodeAt(Source, i + 1) = 3021 AndAlso CodeAt(Source, i + 2) = 2992 AndAlso CodeAt(Source, i + 3) = 3008 Then
-                    TharminiCode &= "=" : i += 3 : Continue For
-                End If
-
-                If Letter >= 0 Then
-                    i += 1
-                    Select Case CodeAt(Source, i)
-                        Case 3021 : TharminiCode &= Bare.Chars(Letter) & ";"
-                        Case 3006 : TharminiCode &= Bare.Chars(Letter) & "h"
-                        Case 3007 : TharminiCode &= Joined(WithI(Letter), Letter, "p")
-                        Case 3008 : TharminiCode &= Joined(WithII(Letter), Letter, "P")
-                        Case 3009 : TharminiCode &= Joined(WithU(Letter), Letter, "{")
-                        Case 3010 : TharminiCode &= Joined(WithUU(Letter), Letter, "_")
-                        Case 3014 : TharminiCode &= "n" & Bare.Chars(Letter)
-                        Case 3015 : TharminiCode &= "N" & Bare.Chars(Letter)
-                        Case 3016 : TharminiCode &= "i" & Bare.Chars(Letter)
-                        Case 3018 : TharminiCode &= "n" & Bare.Chars(Letter) & "h"
-                        Case 3019 : TharminiCode &= "N" & Bare.Chars(Letter) & "h"
-                        Case 3020 : TharminiCode &= "n" & Bare.Chars(Letter) & "s"
-                        ' Bare consonant: the next character is not consumed and is converted on
-                        ' its own.
-                        Case Else : TharminiCode &= Bare.Chars(Letter) : i -= 1
-                    End Select
-                Else
-                    Select Case IntCode
-                        Case 2949 : TharminiCode &= "m"
-                        Case 2950 : TharminiCode &= "M"
-                        Case 2951 : TharminiCode &= ","
-                        Case 2952 : TharminiCode &= "<"
-                        Case 2953 : TharminiCode &= "c"
-                        Case 2954 : TharminiCode &= "C"
-                        Case 2958 : TharminiCode &= "v"
-                        Case 2959 : TharminiCode &= "V"
-                        Case 2960 : TharminiCode &= "I"
-                        Case 2962 : TharminiCode &= "x"
-                        Case 2963 : TharminiCode &= "X"
-                        Case 2964 : TharminiCode &= "xs"
-                        Case 2947 : TharminiCode &= "/"
-                        ' Signs that follow no consonant of the chart, as the lone codes.
-                        Case 3021 : TharminiCode &= ";"
-                        Case 3006 : TharminiCode &= "h"
-                        Case 3007 : TharminiCode &= "p"
-                        Case 3008 : TharminiCode &= "P"
-                        Case 3009 : TharminiCode &= "{"
-                        Case 3010 : TharminiCode &= "_"
-                        Case 44 : TharminiCode &= ">"
-                        ' Everything else, including Latin text and digits, is copied through as
-                        ' the same character.
-                        Case Else : TharminiCode &= ChrW(IntCode)
-                    End Select
-                End If
-            Next i
-
-            Return TharminiCode
+            Return Table.FromUnicode(Source)
         End Function
 
         Public Function TharminitoUnicode(ByVal Source As String) As String
@@ -168,19 +118,6 @@ Namespace Harmini
             Next i
 
             Return Destination
-        End Function
-
-        ' The letter's own code for a sign where the chart has one, else its bare code and the
-        ' sign's lone code.
-        Private Function Joined(ByVal Own As String, ByVal Letter As Integer, ByVal Lone As String) As String
-            If Own <> "" Then Return Own
-            Return Bare.Chars(Letter) & Lone
-        End Function
-
-        ' The character code at Index, or 0 past the end.
-        Private Function CodeAt(ByVal Source As String, ByVal Index As Integer) As Integer
-            If Index < Source.Length Then Return AscW(Source.Chars(Index))
-            Return 0
         End Function
 
         ' The character at Index as a string, or an empty string past the end.
