@@ -49,8 +49,7 @@ Public MustInherit Class TamilDriver
         HookProcedure = AddressOf HookCallback
         HookID = SetWindowsHookEx(WH_KEYBOARD_LL, HookProcedure, GetModuleHandle(Nothing), 0)
         TamilOn = True
-        WordKeys.Clear()
-        Typed = ""
+        EndWord()
         If ShowOption = 1 Then ShowStatus()
     End Sub
 
@@ -94,8 +93,7 @@ Public MustInherit Class TamilDriver
     Private Function KeyDown(ByVal vk As Integer) As Boolean
         If EnableHotKey AndAlso IsHotKey(vk) Then
             TamilOn = Not TamilOn
-            WordKeys.Clear()
-            Typed = ""
+            EndWord()
             ShowStatus()
             ' Scroll Lock and Num Lock still toggle, so their lights follow the language.
             Return vk <> Keys.Scroll AndAlso vk <> Keys.NumLock
@@ -107,13 +105,11 @@ Public MustInherit Class TamilDriver
         End Select
         If KeyIsDown(Keys.ControlKey) OrElse KeyIsDown(Keys.Menu) OrElse KeyIsDown(Keys.LWin) OrElse KeyIsDown(Keys.RWin) Then
             ' Shortcuts stay English and end the word.
-            WordKeys.Clear()
-            Typed = ""
+            EndWord()
             Return False
         End If
         If TamNUM AndAlso vk >= Keys.NumPad0 AndAlso vk <= Keys.NumPad9 Then
-            WordKeys.Clear()
-            Typed = ""
+            EndWord()
             Send(0, Encoder(ChrW(&HBE6 + vk - Keys.NumPad0)))
             Return True
         End If
@@ -125,14 +121,19 @@ Public MustInherit Class TamilDriver
         End If
         Dim Text As String = Layout.KeyText(KeyChar(vk))
         If Text Is Nothing Then
-            WordKeys.Clear()
-            Typed = ""
+            EndWord()
             Return False
         End If
         WordKeys.Add(Text)
         TypeWord()
         Return True
     End Function
+
+    ''' <summary>Starts a new word: later keys no longer change what was typed.</summary>
+    Private Sub EndWord()
+        WordKeys.Clear()
+        Typed = ""
+    End Sub
 
     Private Function IsHotKey(ByVal vk As Integer) As Boolean
         If SCRL Then Return vk = Keys.Scroll
