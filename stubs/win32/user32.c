@@ -5,16 +5,25 @@
      CallNextHookEx passes an event on to the next older hook;
    - keybd_event and SendInput run the chain synchronously for each event, with LLKHF_INJECTED set,
      and a key-down that no hook swallowed goes to the foreground application;
-   - GetKeyState answers from the keys that reached the foreground application.
+   - keys pressed and released on the X keyboard go through the chain too, as Windows' keyboard
+     device does: Mono's Windows Forms reads X events on its UI thread with libX11's XNextEvent,
+     which build.sh routes to win32_XNextEvent below; a key event goes to the hooks that thread
+     installed (not injected) and, unless one swallows it, on to the Mono window it was typed into;
+   - GetKeyState answers from the keys that passed the hooks;
+   - SendMessage(WM_NCLBUTTONDOWN, HTCAPTION) moves the window's top-level X window with the
+     pointer until the left button is released (libX11 opened at run time).
    The foreground application is a plain text: a key-down it receives adds the character the key
    types (KEYEVENTF_UNICODE: that character; Backspace removes the last character; Enter adds a
    newline). If the environment variable WIN32_FOREGROUND_TEXT names a file, that file is the
    application's text (read, changed and written back on every key, so deleting it starts afresh);
    otherwise each key it receives is written as a line to standard output. */
+#include <dlfcn.h>
+#include <pthread.h>
 #include <stdint.h>
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
+#include <unistd.h>
 
 typedef intptr_t (*HOOKPROC)(int nCode, intptr_t wParam, intptr_t lParam);
 
@@ -37,17 +46,19 @@ typedef struct { uint32_t type; union { KEYBDINPUT ki; struct { int32_t dx, dy; 
 
 /* ---- hooks ---- */
 #define MAXHOOKS 64
-static struct { intptr_t id; HOOKPROC proc; } hooks[MAXHOOKS];
+static struct { intptr_t id; HOOKPROC proc; pthread_t thread; } hooks[MAXHOOKS];
 static int nhooks;
 static intptr_t lastid = 0x4B00;
-/* The hook whose procedure is running (innermost event), so CallNextHookEx knows what is next. */
+/* The hook whose procedure is running (innermost event), so CallNextHookEx knows what is next;
+   for a key of the X keyboard only the hooks of the thread reading it are called. */
 static intptr_t current[64];
+static int own_thread_only[64];
 static int depth;
 
 intptr_t SetWindowsHookEx(int idHook, HOOKPROC lpfn, intptr_t hMod, uint32_t dwThreadId) {
     (void)hMod; (void)dwThreadId;
     if (idHook != WH_KEYBOARD_LL || !lpfn || nhooks == MAXHOOKS) return 0;
-    hooks[nhooks].id = ++lastid; hooks[nhooks].proc = lpfn; nhooks++;
+    hooks[nhooks].id = ++lastid; hooks[nhooks].proc = lpfn; hooks[nhooks].thread = pthread_self(); nhooks++;
     return lastid;
 }
 
@@ -64,7 +75,7 @@ int UnhookWindowsHookEx(intptr_t hhk) {
 /* Calls the newest hook older than `below` (hooks are stored oldest first); 0 when none is left. */
 static intptr_t call_from(intptr_t below, int nCode, intptr_t wParam, intptr_t lParam) {
     for (int i = nhooks - 1; i >= 0; i--)
-        if (hooks[i].id < below) {
+        if (hooks[i].id < below && (!own_thread_only[depth - 1] || pthread_equal(hooks[i].thread, pthread_self()))) {
             intptr_t saved = current[depth - 1], r;
             current[depth - 1] = hooks[i].id;
             r = hooks[i].proc(nCode, wParam, lParam);
@@ -168,27 +179,34 @@ static void receive(unsigned c) {
     free(text);
 }
 
-/* One keyboard event: through the hook chain, then (a key-down nobody swallowed) to the application. */
-static void key_event(int vk, int scan, uint32_t flags, uintptr_t extra) {
+/* Runs the hook chain for one key event (vk already a left/right key); nonzero when a hook swallowed
+   it. A key that passes updates the key state. */
+static intptr_t run_hooks(int vk, int scan, uint32_t flags, uintptr_t extra, int injected) {
     KBDLLHOOKSTRUCT info;
     int up = (flags & KEYEVENTF_KEYUP) != 0, msg;
-    if (flags & KEYEVENTF_UNICODE) vk = VK_PACKET;
-    else if (vk >= 0x10 && vk <= 0x12) vk = 0xA0 + 2 * (vk - 0x10); /* hooks see left/right keys */
-    vk &= 0xFF;
     if (vk == 0xA4 || vk == 0xA5) msg = up ? WM_KEYUP : WM_SYSKEYDOWN;
     else if (down(0x12) && !down(0x11)) msg = up ? WM_SYSKEYUP : WM_SYSKEYDOWN;
     else msg = up ? WM_KEYUP : WM_KEYDOWN;
     info.vkCode = (uint32_t)vk; info.scanCode = (uint32_t)scan; info.time = 0; info.dwExtraInfo = extra;
-    info.flags = LLKHF_INJECTED | (up ? LLKHF_UP : 0) | ((flags & KEYEVENTF_EXTENDEDKEY) ? LLKHF_EXTENDED : 0);
+    info.flags = (injected ? LLKHF_INJECTED : 0) | (up ? LLKHF_UP : 0) | ((flags & KEYEVENTF_EXTENDEDKEY) ? LLKHF_EXTENDED : 0);
     intptr_t r = 0;
     if (depth < 64) {
+        own_thread_only[depth] = !injected;
         current[depth++] = INTPTR_MAX;
         r = call_from(INTPTR_MAX, 0, msg, (intptr_t)&info);
         depth--;
     }
-    if (r != 0) return;
-    if (vk != VK_PACKET) set_state(vk, !up);
-    if (up) return;
+    if (r == 0 && vk != VK_PACKET) set_state(vk, !up);
+    return r;
+}
+
+/* One injected keyboard event: through the hook chain, then (a key-down nobody swallowed) to the
+   foreground application. */
+static void key_event(int vk, int scan, uint32_t flags, uintptr_t extra) {
+    if (flags & KEYEVENTF_UNICODE) vk = VK_PACKET;
+    else if (vk >= 0x10 && vk <= 0x12) vk = 0xA0 + 2 * (vk - 0x10); /* hooks see left/right keys */
+    vk &= 0xFF;
+    if (run_hooks(vk, scan, flags, extra, 1) != 0 || (flags & KEYEVENTF_KEYUP)) return;
     int c = vk == VK_PACKET ? scan : key_char(vk);
     if (c) receive((unsigned)c);
 }
@@ -209,11 +227,60 @@ uint32_t SendInput(uint32_t nInputs, const void *pInputs, int cbSize) {
 /* kernel32: every module asked for is "loaded"; one handle stands for all. */
 intptr_t GetModuleHandle(const void *lpModuleName) { (void)lpModuleName; return 0x400000; }
 
-/* ---- window functions (GetForegroundWindow, SetForegroundWindow, Get/SetWindowLong, SendMessage,
-   ReleaseCapture, ...) go below. ---- */
+/* ---- the X keyboard and windows, through libX11 opened at run time ---- */
+typedef struct {
+    int type; unsigned long serial; int send_event; void *display;
+    unsigned long window, root, subwindow, time;
+    int x, y, x_root, y_root; unsigned state, keycode; int same_screen;
+} XKeyEvent;
+typedef union { int type; XKeyEvent xkey; long pad[24]; } XEvent;
+#define KeyPress 2
+#define KeyRelease 3
+
+static void *x11(const char *name) {
+    static void *lib;
+    if (!lib) lib = dlopen("libX11.so.6", RTLD_LAZY);
+    return lib ? dlsym(lib, name) : NULL;
+}
+
+/* The virtual-key code of an X key (0: a key the hooks are not shown). Keys are told apart by their
+   keysym without modifiers; the number pad's by the one its Num Lock state gives. */
+static int x_vk(XKeyEvent *e) {
+    static const char oem[] = ";=,-./`[\\]'";
+    static const uint8_t oemvk[] = {0xBA, 0xBB, 0xBC, 0xBD, 0xBE, 0xBF, 0xC0, 0xDB, 0xDC, 0xDD, 0xDE};
+    static const unsigned long named[][2] = {{0xff08, 0x08}, {0xff09, 0x09}, {0xff0d, 0x0D}, {0xff8d, 0x0D},
+        {0xff14, 0x91}, {0xff7f, 0x90}, {0xffe5, 0x14}, {0xffe1, 0xA0}, {0xffe2, 0xA1}, {0xffe3, 0xA2},
+        {0xffe4, 0xA3}, {0xffe9, 0xA4}, {0xffea, 0xA5}};
+    unsigned long (*lookup)(XKeyEvent *, int) = x11("XLookupKeysym");
+    int (*lookup_string)(XKeyEvent *, char *, int, unsigned long *, void *) = x11("XLookupString");
+    unsigned long ks = lookup(e, 0), pad = 0;
+    char buf[8];
+    const char *o;
+    if (ks >= 0xff80 && ks <= 0xffb9) lookup_string(e, buf, sizeof buf, &pad, NULL);
+    if (pad >= 0xffb0 && pad <= 0xffb9) return 0x60 + (int)(pad - 0xffb0);
+    if (pad >= 0xffaa && pad <= 0xffaf) return 0x6A + (int)(pad - 0xffaa);
+    if (ks >= 'a' && ks <= 'z') return (int)ks - 32;
+    if ((ks >= '0' && ks <= '9') || ks == ' ') return (int)ks;
+    if (ks && ks < 0x80 && (o = strchr(oem, (int)ks))) return oemvk[o - oem];
+    if (ks >= 0xffbe && ks <= 0xffc9) return 0x70 + (int)(ks - 0xffbe);
+    for (size_t i = 0; i < sizeof named / sizeof named[0]; i++)
+        if (named[i][0] == ks) return (int)named[i][1];
+    return 0;
+}
+
+/* libX11's XNextEvent as Mono's Windows Forms calls it (routed here by build.sh): a key of the X
+   keyboard first goes through the hook chain; one a hook swallowed becomes an event Mono ignores. */
+int win32_XNextEvent(void *display, XEvent *ev) {
+    int (*next)(void *, XEvent *) = x11("XNextEvent");
+    int r = next(display, ev), vk;
+    if ((ev->type == KeyPress || ev->type == KeyRelease) && nhooks > 0 && (vk = x_vk(&ev->xkey)) != 0
+        && run_hooks(vk, (int)ev->xkey.keycode - 8, ev->type == KeyRelease ? KEYEVENTF_KEYUP : 0, 0, 0) != 0)
+        ev->type = 0;
+    return r;
+}
+
 /* The windows (modWindow in 004_CyvoRia): the foreground handle is the last one set; each window's
-   long values (GWL_EXSTYLE and the like) are remembered per handle and index; messages and mouse
-   capture have no window system behind them here and answer 0. */
+   long values (GWL_EXSTYLE and the like) are remembered per handle and index. */
 static intptr_t foreground;
 #define MAXLONGS 256
 static struct { intptr_t hwnd; int index; int32_t value; } longs[MAXLONGS];
@@ -242,8 +309,36 @@ int32_t SetWindowLong(intptr_t hWnd, int nIndex, int32_t dwNewLong) {
     return old;
 }
 
+/* WM_NCLBUTTONDOWN on the caption: Windows' move loop, following the pointer until the left button
+   is released. Other messages have no window system behind them here and answer 0. */
 intptr_t SendMessage(intptr_t hWnd, unsigned Msg, intptr_t wParam, intptr_t lParam) {
-    (void)hWnd; (void)Msg; (void)wParam; (void)lParam;
+    (void)lParam;
+    static void *dpy;
+    void *(*open_display)(const char *) = x11("XOpenDisplay");
+    if (Msg != 0xA1 || wParam != 2 || !open_display || (!dpy && !(dpy = open_display(NULL)))) return 0;
+    int (*query_tree)(void *, unsigned long, unsigned long *, unsigned long *, unsigned long **, unsigned *) = x11("XQueryTree");
+    int (*query_pointer)(void *, unsigned long, unsigned long *, unsigned long *, int *, int *, int *, int *, unsigned *) = x11("XQueryPointer");
+    int (*get_geometry)(void *, unsigned long, unsigned long *, int *, int *, unsigned *, unsigned *, unsigned *, unsigned *) = x11("XGetGeometry");
+    int (*move_window)(void *, unsigned long, int, int) = x11("XMoveWindow");
+    int (*flush)(void *) = x11("XFlush");
+    int (*xfree)(void *) = x11("XFree");
+    unsigned long top = (unsigned long)hWnd, root, parent, *children, rw, cw;
+    unsigned n, w, h, bw, depth_, mask;
+    int x, y, px, py, qx, qy, wx, wy;
+    while (query_tree(dpy, top, &root, &parent, &children, &n) && parent != root) {
+        if (children) xfree(children);
+        top = parent;
+    }
+    if (children) xfree(children);
+    if (!get_geometry(dpy, top, &rw, &x, &y, &w, &h, &bw, &depth_) || !query_pointer(dpy, root, &rw, &cw, &px, &py, &wx, &wy, &mask)) return 0;
+    qx = px; qy = py;
+    while (query_pointer(dpy, root, &rw, &cw, &qx, &qy, &wx, &wy, &mask) && (mask & 0x100)) {
+        move_window(dpy, top, x + qx - px, y + qy - py);
+        flush(dpy);
+        usleep(10000);
+    }
+    move_window(dpy, top, x + qx - px, y + qy - py);
+    flush(dpy);
     return 0;
 }
 
