@@ -1,7 +1,7 @@
 /* Stand-in for Windows: the kernel32 and gdi32 members the suite declares, for running under Mono
    on Linux (see build.sh). Called members only:
-   - kernel32 GetPrivateProfileString, WritePrivateProfileString(A), WritePrivateProfileSection:
-     real INI files read and written the way Windows does (strings arrive as UTF-8 under Mono).
+   - kernel32 WritePrivateProfileString(A), WritePrivateProfileSection: real INI files written the
+     way Windows does (strings arrive as UTF-8 under Mono).
    - gdi32 SelectObject and GetFontUnicodeRanges: the font selected into a DC is a libgdiplus font
      (what Mono's Font.ToHfont() hands over); its family comes from libgdiplus and its character
      coverage from fontconfig. */
@@ -15,7 +15,7 @@
 
 /* ---------- kernel32: INI files ---------- */
 
-typedef struct { char **line; int n, cap, bom; } Ini;
+typedef struct { char **line; int n, cap; } Ini;
 
 static void ini_add(Ini *f, int at, const char *s, size_t len)
 {
@@ -56,7 +56,6 @@ static void ini_read(Ini *f, const char *path)
     } while (r > 0);
     fclose(fp);
     char *p = buf, *end = buf + len;
-    if (len >= 3 && memcmp(p, "\xEF\xBB\xBF", 3) == 0) { f->bom = 1; p += 3; }
     while (p < end) {
         char *nl = memchr(p, '\n', end - p), *e = nl ? nl : end;
         size_t l = e - p;
@@ -71,7 +70,6 @@ static int ini_write(Ini *f, const char *path)
 {
     FILE *fp = open_path(path, "wb");
     if (!fp) return 0;
-    if (f->bom) fputs("\xEF\xBB\xBF", fp);
     for (int i = 0; i < f->n; i++) fprintf(fp, "%s\r\n", f->line[i]);
     return fclose(fp) == 0;
 }
@@ -100,14 +98,13 @@ static int is_section(const char *line, const char **name, const char **name_end
     return 1;
 }
 
-/* A "key=value" line (a line without '=' is a key without value; ';' starts a comment). */
-static int is_key(const char *line, const char **key, const char **key_end, const char **value)
+/* A "key=value" line: gives the key's bounds. */
+static int is_key(const char *line, const char **key, const char **key_end)
 {
     const char *s, *e = trim(line, strlen(line), &s);
-    if (s == e || *s == ';') return 0;
+    if (s == e) return 0;
     const char *eq = memchr(s, '=', e - s);
     *key_end = trim(s, (eq ? eq : e) - s, key);
-    *value = eq ? eq + 1 : NULL;
     return 1;
 }
 
@@ -125,18 +122,10 @@ static int find_section(Ini *f, const char *name, int *end)
 
 static int find_key(Ini *f, int from, int to, const char *key)
 {
-    const char *s, *e, *v;
+    const char *s, *e;
     for (int i = from; i < to; i++)
-        if (is_key(f->line[i], &s, &e, &v) && same(s, e, key)) return i;
+        if (is_key(f->line[i], &s, &e) && same(s, e, key)) return i;
     return -1;
-}
-
-/* Where new lines of a section go: after its last non-blank line. */
-static int section_tail(Ini *f, int sec, int end)
-{
-    const char *s;
-    while (end > sec + 1 && trim(f->line[end - 1], strlen(f->line[end - 1]), &s) == s) end--;
-    return end;
 }
 
 static char *key_line(const char *key, size_t keylen, const char *value)
@@ -146,117 +135,42 @@ static char *key_line(const char *key, size_t keylen, const char *value)
     return l;
 }
 
-/* Copies s to buf (size bytes, NUL included), cut on a UTF-8 boundary; the count copied. */
-static int copy_out(char *buf, int size, const char *s, size_t len)
-{
-    if (size <= 0) return 0;
-    if (len > (size_t)size - 1) {
-        len = size - 1;
-        while (len && (s[len] & 0xC0) == 0x80) len--;
-    }
-    memcpy(buf, s, len); buf[len] = 0;
-    return (int)len;
-}
-
-/* A NUL-separated list that ends with a second NUL; cut to size as Windows does (returns size - 2). */
-static int list_out(char *buf, int size, char **item, size_t *len, int n)
-{
-    int at = 0;
-    if (size < 2) { if (size == 1) buf[0] = 0; return 0; }
-    for (int i = 0; i < n; i++) {
-        if (at + (int)len[i] + 2 > size) {
-            memcpy(buf + at, item[i], size - 2 - at);
-            buf[size - 2] = buf[size - 1] = 0;
-            return size - 2;
-        }
-        memcpy(buf + at, item[i], len[i]); at += len[i]; buf[at++] = 0;
-    }
-    buf[at] = 0;
-    if (at == 0) buf[1] = 0;
-    return at;
-}
-
-int GetPrivateProfileString(const char *app, const char *key, const char *def, char *buf, int size,
-                            const char *path)
-{
-    Ini f; ini_read(&f, path ? path : "");
-    int ret, end, sec = app ? find_section(&f, app, &end) : -1;
-    const char *s, *e, *v;
-    if (!app || !key) {
-        /* All section names, or all key names of the section. */
-        char **item = malloc((f.n + 1) * sizeof(char *)); size_t *len = malloc((f.n + 1) * sizeof(size_t)); int n = 0;
-        for (int i = app ? sec + 1 : 0; (app ? sec >= 0 && i < end : i < f.n); i++)
-            if (app ? is_key(f.line[i], &s, &e, &v) : is_section(f.line[i], &s, &e)) { item[n] = (char *)s; len[n++] = e - s; }
-        ret = list_out(buf, size, item, len, n);
-        free(item); free(len);
-    } else {
-        int k = sec >= 0 ? find_key(&f, sec + 1, end, key) : -1;
-        if (k >= 0 && is_key(f.line[k], &s, &e, &v) && v) {
-            e = trim(v, strlen(v), &s);
-            if (e - s >= 2 && (*s == '"' || *s == '\'') && e[-1] == *s) { s++; e--; }
-        } else {
-            def = def ? def : "";
-            e = trim(def, strlen(def), &s);
-            s = def;
-        }
-        ret = copy_out(buf, size, s, e - s);
-    }
-    ini_free(&f);
-    return ret;
-}
-
-/* Sets key=value in the section (a new section is appended at the end of the file); a NULL value
-   deletes the key, a NULL key deletes the section. A NULL section only flushes: nothing to do. */
+/* Sets key=value in the section (a new section is appended at the end of the file). */
 int WritePrivateProfileString(const char *app, const char *key, const char *value, const char *path)
 {
-    if (!app) return 1;
-    if (!path) return 0;
     Ini f; ini_read(&f, path);
-    int end, sec = find_section(&f, app, &end), changed = 1;
-    if (!key) {
-        if (sec >= 0) ini_del(&f, sec, end); else changed = 0;
-    } else if (sec < 0) {
-        if (value) {
-            char *l = malloc(strlen(app) + 3); sprintf(l, "[%s]", app);
-            ini_add(&f, f.n, l, strlen(l)); free(l);
-            l = key_line(key, strlen(key), value); ini_add(&f, f.n, l, strlen(l)); free(l);
-        } else changed = 0;
+    int end, sec = find_section(&f, app, &end), k = sec >= 0 ? find_key(&f, sec + 1, end, key) : -1;
+    const char *s, *e;
+    char *l;
+    if (sec < 0) {
+        l = malloc(strlen(app) + 3); sprintf(l, "[%s]", app);
+        ini_add(&f, f.n, l, strlen(l)); free(l);
+        l = key_line(key, strlen(key), value); ini_add(&f, f.n, l, strlen(l)); free(l);
+    } else if (k >= 0) {
+        is_key(f.line[k], &s, &e);
+        l = key_line(s, e - s, value); free(f.line[k]); f.line[k] = l;
     } else {
-        int k = find_key(&f, sec + 1, end, key);
-        const char *s, *e, *v;
-        if (k >= 0 && !value) ini_del(&f, k, k + 1);
-        else if (k >= 0) {
-            is_key(f.line[k], &s, &e, &v);
-            char *l = key_line(s, e - s, value); free(f.line[k]); f.line[k] = l;
-        } else if (value) {
-            char *l = key_line(key, strlen(key), value);
-            ini_add(&f, section_tail(&f, sec, end), l, strlen(l)); free(l);
-        } else changed = 0;
+        l = key_line(key, strlen(key), value);
+        ini_add(&f, end, l, strlen(l)); free(l);
     }
-    int ok = changed ? ini_write(&f, path) : 1;
+    int ok = ini_write(&f, path);
     ini_free(&f);
     return ok;
 }
 
+/* Called with no section only (INIFile.Flush): nothing is cached, so nothing to do. */
 int WritePrivateProfileStringA(const char *app, const char *key, const char *value, const char *path)
 {
-    return WritePrivateProfileString(app, key, value, path);
+    return 1;
 }
 
-/* Replaces the whole section with the NUL-separated "key=value" list (ending with a second NUL);
-   a NULL list deletes the section. */
+/* Called with no list only (INIFile.DeleteString): deletes the section with its keys. */
 int WritePrivateProfileSection(const char *app, const char *list, const char *path)
 {
-    if (!app || !path) return 0;
-    if (!list) return WritePrivateProfileString(app, NULL, NULL, path);
     Ini f; ini_read(&f, path);
     int end, sec = find_section(&f, app, &end);
-    if (sec < 0) {
-        char *l = malloc(strlen(app) + 3); sprintf(l, "[%s]", app);
-        sec = f.n; ini_add(&f, f.n, l, strlen(l)); free(l);
-    } else ini_del(&f, sec + 1, section_tail(&f, sec, end));
-    for (int at = sec + 1; *list; list += strlen(list) + 1) ini_add(&f, at++, list, strlen(list));
-    int ok = ini_write(&f, path);
+    if (sec >= 0) ini_del(&f, sec, end);
+    int ok = sec < 0 || ini_write(&f, path);
     ini_free(&f);
     return ok;
 }
