@@ -2,34 +2,29 @@
 """Stand-in for the maker's update web server (www.typing-tool.example / www.updates.example),
 which can't be had here. CyvoRia's Check for update downloads /files/version.txt and frmUpdate
 downloads /files/cyvoriasetup.exe from it. This small server listens on 127.0.0.1 and answers those
-two paths for any host, so it works as the HTTP proxy the program is pointed at by the setting
-http_proxy=http://127.0.0.1:PORT (Mono's WebClient honours it); no code of the program changes.
+two paths for any host with the files of the same names in FOLDER, so it works as the HTTP proxy the
+program is pointed at by the setting http_proxy=http://127.0.0.1:PORT (Mono's WebClient honours it).
 
-    python3 stubs/update-server/update_server.py [PORT [VERSION]]     (defaults: 8765, 2.0.0.0)
-
-version.txt holds VERSION; cyvoriasetup.exe is a placeholder file (there is no real setup here).
+    python3 stubs/update-server/update_server.py PORT FOLDER
 """
+import os
 import sys
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
 from urllib.parse import urlsplit
 
-PORT = int(sys.argv[1]) if len(sys.argv) > 1 else 8765
-VERSION = sys.argv[2] if len(sys.argv) > 2 else "2.0.0.0"
-SETUP = b"CyvoRia setup placeholder served by the update stand-in.\r\n" * 4096
+PORT, FOLDER = int(sys.argv[1]), sys.argv[2]
 
 
 class Handler(BaseHTTPRequestHandler):
     def do_GET(self):
         path = urlsplit(self.path).path
-        if path.endswith("/files/version.txt"):
-            body, kind = VERSION.encode("ascii"), "text/plain"
-        elif path.endswith("/files/cyvoriasetup.exe"):
-            body, kind = SETUP, "application/octet-stream"
-        else:
+        name = next((n for n in ("version.txt", "cyvoriasetup.exe") if path.endswith("/files/" + n)), None)
+        if name is None:
             self.send_error(404)
             return
+        with open(os.path.join(FOLDER, name), "rb") as f:
+            body = f.read()
         self.send_response(200)
-        self.send_header("Content-Type", kind)
         self.send_header("Content-Length", str(len(body)))
         self.end_headers()
         self.wfile.write(body)

@@ -129,7 +129,8 @@ Public Class StartScreenTests
         Dim frm = StartScreen()
         Dim port As Integer = 18765
         Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
-        Dim server As Process = Process.Start("python3", """" & Path.Combine(root, "stubs", "update-server", "update_server.py") & """ " & port & " 9.9.9.9")
+        File.WriteAllText(Path.Combine(Temp, "version.txt"), "9.9.9.9")
+        Dim server As Process = Process.Start("python3", """" & Path.Combine(root, "stubs", "update-server", "update_server.py") & """ " & port & " " & Temp)
         Try
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
             For i As Integer = 1 To 50
