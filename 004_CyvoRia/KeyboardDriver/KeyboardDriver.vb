@@ -6,7 +6,7 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Public Module KeyboardDriver
 
-    Friend Const WH_KEYBOARD_LL As Integer = 13
+    Public Const WH_KEYBOARD_LL As Integer = 13
     Friend Const WM_KEYDOWN As Integer = &H100
     Friend Const WM_SYSKEYDOWN As Integer = &H104
     Friend Const INPUT_KEYBOARD As Integer = 1
@@ -14,7 +14,7 @@ Public Module KeyboardDriver
     Friend Const KEYEVENTF_UNICODE As Integer = 4
     Friend Const VK_PACKET As Integer = &HE7
 
-    Friend Delegate Function LowLevelKeyboardProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Public Delegate Function LowLevelKeyboardProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 
     <StructLayout(LayoutKind.Sequential)>
     Friend Structure KBDLLHOOKSTRUCT
@@ -58,15 +58,15 @@ Public Module KeyboardDriver
     End Structure
 
     <DllImport("user32.dll", SetLastError:=True)>
-    Friend Function SetWindowsHookEx(ByVal idHook As Integer, ByVal lpfn As LowLevelKeyboardProc, ByVal hMod As IntPtr, ByVal dwThreadId As UInteger) As IntPtr
+    Public Function SetWindowsHookEx(ByVal idHook As Integer, ByVal lpfn As LowLevelKeyboardProc, ByVal hMod As IntPtr, ByVal dwThreadId As UInteger) As IntPtr
     End Function
 
     <DllImport("user32.dll", SetLastError:=True)>
-    Friend Function UnhookWindowsHookEx(ByVal hhk As IntPtr) As <MarshalAs(UnmanagedType.Bool)> Boolean
+    Public Function UnhookWindowsHookEx(ByVal hhk As IntPtr) As <MarshalAs(UnmanagedType.Bool)> Boolean
     End Function
 
     <DllImport("user32.dll")>
-    Friend Function CallNextHookEx(ByVal hhk As IntPtr, ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Public Function CallNextHookEx(ByVal hhk As IntPtr, ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     End Function
 
     <DllImport("user32.dll", SetLastError:=True)>

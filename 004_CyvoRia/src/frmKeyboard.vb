@@ -1,5 +1,6 @@
 Imports System.Runtime.InteropServices
 Imports Tamil
+Imports KeyboardDriver
 Imports SpecialCharacter
 
 Partial Public Class frmKeyboard

@@ -1,8 +1,8 @@
 Imports System.IO
 Imports System.Net
-Imports System.Runtime.InteropServices
 Imports CyvoRia
 Imports Microsoft.Win32
+Imports Tamil
 Imports Xunit
 
 ''' <summary>
@@ -12,10 +12,6 @@ Imports Xunit
 ''' with no update check at start-up.
 ''' </summary>
 Public Class StartScreenTests
-
-    <DllImport("user32.dll")>
-    Private Shared Sub keybd_event(ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As IntPtr)
-    End Sub
 
     Private Shared ReadOnly Temp As String = Path.Combine(Path.GetTempPath(), "cyvoria-tests")
 
