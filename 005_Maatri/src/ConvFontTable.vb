@@ -82,7 +82,7 @@ Friend Class FontTable
     End Function
 
     ' The character code at Index, or 0 past the end.
-    Private Shared Function CodeAt(ByVal Source As String, ByVal Index As Integer) As Integer
+    Public Shared Function CodeAt(ByVal Source As String, ByVal Index As Integer) As Integer
         If Index < Source.Length Then Return AscW(Source.Chars(Index))
         Return 0
     End Function

@@ -14,7 +14,7 @@ Namespace Tam
         ' Consonants.Length, is the cluster க்ஷ. A 0 means the table has no such code. Lone: the
         ' vowels and ஃ, the signs that follow no consonant of the table, and the symbols; everything
         ' else, including Latin text, digits and ா with no consonant, is copied through.
-        Private ReadOnly Table As New FontTable With {
+        Friend ReadOnly Table As New FontTable With {
             .Consonants = "கஙசஞடணதநபமயரலவழளறனஸஷஜஹ",
             .Bare = FontTable.Codes(232, 233, 234, 235, 236, 237, 238, 239, 240, 241, 242, 243, 244, 245, 246, 247, 248, 249, 250, 251, 252, 253, 254),
             .Dead = FontTable.Codes(8218, 402, 8222, 8230, 8224, 8225, 710, 8240, 352, 8249, 338, 732, 8482, 353, 8250, 339, 376, 161, 118, 119, 120, 121, 122),
