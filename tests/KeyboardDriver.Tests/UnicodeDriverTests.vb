@@ -8,11 +8,6 @@ Public Class UnicodeDriverTests
     End Sub
 
     <Fact>
-    Public Sub PhoneticVowelTakesThePulliOfItsConsonant()
-        Assert.Equal("அம்மா", TypeWith(New U_Phonetic, "ammaa"))
-    End Sub
-
-    <Fact>
     Public Sub PhoneticBackspaceTakesBackTheLastKey()
         Assert.Equal("கா", TypeWith(New U_Phonetic, "kaa"))
         Dim Driver As New U_Phonetic

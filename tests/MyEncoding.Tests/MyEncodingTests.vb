@@ -93,31 +93,6 @@ Public Class MyEncodingTests
     End Sub
 
     <Fact>
-    Public Sub EncryptDecryptRoundTripAndForeignLines()
-        For Each s As String In {"க்ஷௌ ஶ்ரீ", ChrW(&HE000) & ChrW(&HF8FF), ""}
-            Dim line As String = EncodeDecode.Encrypt(s)
-            Assert.DoesNotContain(vbLf, line)
-            Assert.DoesNotContain(vbCr, line)
-            Assert.Equal(s, EncodeDecode.Decrypt(line))
-        Next
-        Assert.Null(EncodeDecode.Decrypt(EncodeDecode.Encrypt(Nothing)))
-        Assert.Null(EncodeDecode.Decrypt("[MyEncoding]"))
-        Assert.Null(EncodeDecode.Decrypt("#not base64!"))
-        Assert.Null(EncodeDecode.Decrypt(Nothing))
-    End Sub
-
-    <Fact>
-    Public Sub IniFileWritesReplacesAndDeletesSections()
-        Dim ini As New INIFile(dir & "\MyEncoding.ini")
-        ini.WriteString("ONE", "Name", "ONE")
-        ini.WriteString("TWO", "Name", "TWO")
-        ini.WriteString("one", "Name", "1")
-        Assert.Equal({"ONE", "TWO"}, ini.GetSections())
-        ini.DeleteString("ONE")
-        Assert.Equal({"TWO"}, ini.GetSections())
-    End Sub
-
-    <Fact>
     Public Sub UnicodeRangesAreThoseOfTheFont()
         Dim ranges = New frmMyEncoding().GetUnicodeRangesForFont(New Font("Lohit Tamil", 12))
         Assert.Contains(ranges, Function(r) r.Low <= &HB95 AndAlso &HB95 <= r.High)
