@@ -7,38 +7,25 @@ Imports System.IO.Compression
 Imports System.Xml
 
 Public Class Application
-    Private ReadOnly _documents As New Documents(Me)
-    Private ReadOnly _selection As New Selection
-
     Public Property Visible As Boolean
-
-    Public ReadOnly Property Documents As Documents
-        Get
-            Return _documents
-        End Get
-    End Property
-
-    Public ReadOnly Property Selection As Selection
-        Get
-            Return _selection
-        End Get
-    End Property
+    Public ReadOnly Property Documents As New Documents(Me)
+    Public ReadOnly Property Selection As New Selection
 
     Public Sub Quit()
     End Sub
 End Class
 
 Public Class Documents
-    Private ReadOnly _app As Application
+    Private ReadOnly App As Application
 
-    Friend Sub New(ByVal app As Application)
-        _app = app
+    Friend Sub New(ByVal App As Application)
+        Me.App = App
     End Sub
 
     Public Function Open(ByVal FileName As Object) As Document
         Dim path As String = CStr(FileName)
         Dim doc As New Document
-        doc.App = _app
+        doc.App = App
         If path.EndsWith(".docx", StringComparison.OrdinalIgnoreCase) Then
             doc.Text = ReadDocx(path)
         Else
