@@ -792,6 +792,7 @@ Public Class frmMyEncoding
                 setting.WriteString(enm, "FontName", efont)
                 setting.WriteString(enm, "CharCount", ecount)
                 setting.WriteString(enm, "File", folder & enm & ".enc")
+                EncodingAddedorDeleted = True
 
                 MsgBox("File Imported Successfully")
 
