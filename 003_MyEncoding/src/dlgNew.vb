@@ -1,9 +1,6 @@
-Imports System.IO
-
 ''' <summary>
 ''' Asks for a new encoding's name and font (btnNew_Click of frmMyEncoding reads txtEncodingName and
-''' cboFonts). OK closes it only with a name that can be a file name and an INI section and is not
-''' taken yet, and with a font chosen.
+''' cboFonts). OK closes it only with a name given and not taken yet, and with a font chosen.
 ''' </summary>
 Public Class dlgNew
 
@@ -16,10 +13,8 @@ Public Class dlgNew
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim name As String = txtEncodingName.Text.ToUpper
-        Dim reserved As New List(Of String) From {"CON", "PRN", "AUX", "NUL", "COM1", "COM2", "COM3", "COM4", "COM5", "COM6", "COM7", "COM8", "COM9", "LPT1", "LPT2", "LPT3", "LPT4", "LPT5", "LPT6", "LPT7", "LPT8", "LPT9"}
-        If name.Trim = "" Or name <> name.Trim Or name.EndsWith(".") Or name.IndexOfAny("\/:*?""<>|[];=".ToCharArray) >= 0 _
-            Or name.Any(Function(c) AscW(c) < 32) Or reserved.Contains(name) Then
-            MsgBox("Please enter a name that can be a file name (no \ / : * ? "" < > | [ ] ; =)")
+        If name = "" Then
+            MsgBox("Please Enter Encoding Name")
         ElseIf frmMyEncoding.CheckEncodingExists(name) Then
             MsgBox("Encoding Name Already Exists")
         ElseIf cboFonts.SelectedIndex = -1 Then

@@ -33,13 +33,9 @@ Friend Class MyEncodingGlyphs
     ''' <summary>The file's glyphs, or Nothing for a file that is not a MyEncoding file.</summary>
     Friend Shared Function Read(ByVal Path As String) As MyEncodingGlyphs
         Dim Lines As New List(Of String)
-        Try
-            For Each Line As String In IO.File.ReadAllLines(Path)
-                Lines.Add(EncodeDecode.Decrypt(Line))
-            Next
-        Catch ex As IO.IOException
-            Return Nothing
-        End Try
+        For Each Line As String In IO.File.ReadAllLines(Path)
+            Lines.Add(EncodeDecode.Decrypt(Line))
+        Next
         ' The marker line, then the header, whose first line is its own length, then the glyphs.
         Dim HeaderLines As Integer
         If Lines.Count < 2 OrElse Lines(0) <> Marker OrElse Not Integer.TryParse(Lines(1), HeaderLines) Then Return Nothing
