@@ -62,6 +62,20 @@ Public Class StartScreenTests
     End Sub
 
     <Fact>
+    Public Sub EeZeeTamilKeysJoinIntoSyllables()
+        Dim typed As String = Path.Combine(Temp, "typed.txt")
+        Environment.SetEnvironmentVariable("WIN32_FOREGROUND_TEXT", typed)
+        File.Delete(typed)
+        Dim kb As New frmeeZeeTamil
+        kb.Show()
+        For Each key As Button In {kb.ButtonUyir1, kb.ButtonMei10, kb.ButtonModifierAyutham, kb.ButtonMei10, kb.ButtonModifier1}
+            key.PerformClick()
+        Next
+        kb.Close()
+        Assert.Equal("அம்மா", File.ReadAllText(typed))
+    End Sub
+
+    <Fact>
     Public Sub OptionsAreKeptInTheRegistry()
         Dim frm = StartScreen()
         Dim dlg As dlgSettings = Global.CyvoRia.My.MyProject.Forms.dlgSettings
