@@ -1674,6 +1674,16 @@ Partial Public Class frmKeyboard
         End Try
 
     End Sub
+    ''' <summary>
+    ''' A WINDOW layout is chosen as on the start screen, whose choice relabels the keys, swaps the
+    ''' driver and sets the checks. A layout its list lacks (Tamil99 under a user encoding) does nothing.
+    ''' </summary>
+    Private Sub mnuPhonetic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPhonetic.Click, mnuTypewriter.Click, mnuTamil99.Click
+
+        Dim Layout As String = sender.Text.Replace("&", "")
+        If frmStartScreen.cbOnscreenKeyboard.Items.Contains(Layout) Then frmStartScreen.cbOnscreenKeyboard.SelectedItem = Layout
+
+    End Sub
     Private Sub mnuClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClose.Click
 
         Me.Close()
