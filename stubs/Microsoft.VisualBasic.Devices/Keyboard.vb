@@ -4,8 +4,8 @@ Imports System.Runtime.InteropServices
 ' compiled into CyvoRia where the OS is not Windows: there the library's SendKeys calls Mono's SendKeys,
 ' which sends only to the X active window and never to the application typed into. The compiler takes
 ' this type over the library's one of the same name. Called members only. It types the text into the
-' foreground application through user32's SendInput: each character as a Unicode key, "{BACKSPACE}"
-' as the Backspace key.
+' foreground application through user32's SendInput: each character as a Unicode key, a control
+' character (Enter, Tab, Backspace) and "{BACKSPACE}" as their keys, as Windows' SendKeys maps them.
 Namespace Global.Microsoft.VisualBasic.Devices
 
     Public Class Keyboard
@@ -48,8 +48,13 @@ Namespace Global.Microsoft.VisualBasic.Devices
                 Inputs.Add(Key(VK_BACK, 0, KEYEVENTF_KEYUP))
             Else
                 For Each c As Char In keys
-                    Inputs.Add(Key(0, AscW(c), KEYEVENTF_UNICODE))
-                    Inputs.Add(Key(0, AscW(c), KEYEVENTF_UNICODE Or KEYEVENTF_KEYUP))
+                    If AscW(c) < 32 Then
+                        Inputs.Add(Key(AscW(c), 0, 0))
+                        Inputs.Add(Key(AscW(c), 0, KEYEVENTF_KEYUP))
+                    Else
+                        Inputs.Add(Key(0, AscW(c), KEYEVENTF_UNICODE))
+                        Inputs.Add(Key(0, AscW(c), KEYEVENTF_UNICODE Or KEYEVENTF_KEYUP))
+                    End If
                 Next
             End If
             SendInput(CUInt(Inputs.Count), Inputs.ToArray, Marshal.SizeOf(GetType(INPUT)))
