@@ -43,20 +43,14 @@ Namespace Global.Microsoft.VisualBasic.Devices
         ''' <summary>SendInput has typed the keys when it returns, so wait has nothing to wait for.</summary>
         Public Sub SendKeys(ByVal keys As String, ByVal wait As Boolean)
             Dim Inputs As New List(Of INPUT)
-            If keys = "{BACKSPACE}" Then
-                Inputs.Add(Key(VK_BACK, 0, 0))
-                Inputs.Add(Key(VK_BACK, 0, KEYEVENTF_KEYUP))
-            Else
-                For Each c As Char In keys
-                    If AscW(c) < 32 Then
-                        Inputs.Add(Key(AscW(c), 0, 0))
-                        Inputs.Add(Key(AscW(c), 0, KEYEVENTF_KEYUP))
-                    Else
-                        Inputs.Add(Key(0, AscW(c), KEYEVENTF_UNICODE))
-                        Inputs.Add(Key(0, AscW(c), KEYEVENTF_UNICODE Or KEYEVENTF_KEYUP))
-                    End If
-                Next
-            End If
+            For Each c As Char In If(keys = "{BACKSPACE}", ChrW(VK_BACK), keys)
+                ' A control character goes as its key, any other as a Unicode key.
+                Dim vk As Integer = If(AscW(c) < 32, AscW(c), 0)
+                Dim Scan As Integer = If(vk = 0, AscW(c), 0)
+                Dim Flags As Integer = If(vk = 0, KEYEVENTF_UNICODE, 0)
+                Inputs.Add(Key(vk, Scan, Flags))
+                Inputs.Add(Key(vk, Scan, Flags Or KEYEVENTF_KEYUP))
+            Next
             SendInput(CUInt(Inputs.Count), Inputs.ToArray, Marshal.SizeOf(GetType(INPUT)))
         End Sub
 

@@ -117,9 +117,8 @@ static void set_state(int vk, int isdown) {
 }
 
 /* ---- the foreground application ---- */
-/* The character a key types on a US keyboard with the present Shift and Caps Lock state; 0 none. */
-static int key_char(int vk) {
-    int shift = down(0x10) != 0, caps = keystate[0x14] & 1;
+/* The character a key types on a US keyboard with the Shift and Caps Lock state given; 0 none. */
+static int us_char(int vk, int shift, int caps) {
     static const char *oem = ";=,-./`", *oemshift = ":+<_>?~", *br = "[\\]'", *brshift = "{|}\"";
     static const char *digshift = ")!@#$%^&*(";
     if (vk >= 'A' && vk <= 'Z') return (shift ^ caps) ? vk : vk + 32;
@@ -133,6 +132,8 @@ static int key_char(int vk) {
     if (vk == 0x08) return '\b';
     return 0;
 }
+
+static int key_char(int vk) { return us_char(vk, down(0x10) != 0, keystate[0x14] & 1); }
 
 static int utf8_put(char *out, unsigned c) {
     if (c < 0x80) { out[0] = (char)c; return 1; }
@@ -246,22 +247,20 @@ static void *x11(const char *name) {
 /* The virtual-key code of an X key (0: a key the hooks are not shown). Keys are told apart by their
    keysym without modifiers; the number pad's by the one its Num Lock state gives. */
 static int x_vk(XKeyEvent *e) {
-    static const char oem[] = ";=,-./`[\\]'";
-    static const uint8_t oemvk[] = {0xBA, 0xBB, 0xBC, 0xBD, 0xBE, 0xBF, 0xC0, 0xDB, 0xDC, 0xDD, 0xDE};
     static const unsigned long named[][2] = {{0xff08, 0x08}, {0xff09, 0x09}, {0xff0d, 0x0D}, {0xff8d, 0x0D},
         {0xff14, 0x91}, {0xff7f, 0x90}, {0xffe5, 0x14}, {0xffe1, 0xA0}, {0xffe2, 0xA1}, {0xffe3, 0xA2},
         {0xffe4, 0xA3}, {0xffe9, 0xA4}, {0xffea, 0xA5}};
-    unsigned long (*lookup)(XKeyEvent *, int) = x11("XLookupKeysym");
-    int (*lookup_string)(XKeyEvent *, char *, int, unsigned long *, void *) = x11("XLookupString");
+    static unsigned long (*lookup)(XKeyEvent *, int);
+    static int (*lookup_string)(XKeyEvent *, char *, int, unsigned long *, void *);
+    if (!lookup) { lookup = x11("XLookupKeysym"); lookup_string = x11("XLookupString"); }
     unsigned long ks = lookup(e, 0), pad = 0;
     char buf[8];
-    const char *o;
     if (ks >= 0xff80 && ks <= 0xffb9) lookup_string(e, buf, sizeof buf, &pad, NULL);
     if (pad >= 0xffb0 && pad <= 0xffb9) return 0x60 + (int)(pad - 0xffb0);
     if (pad >= 0xffaa && pad <= 0xffaf) return 0x6A + (int)(pad - 0xffaa);
-    if (ks >= 'a' && ks <= 'z') return (int)ks - 32;
-    if ((ks >= '0' && ks <= '9') || ks == ' ') return (int)ks;
-    if (ks && ks < 0x80 && (o = strchr(oem, (int)ks))) return oemvk[o - oem];
+    if (ks && ks < 0x80)
+        for (int vk = 0x20; vk <= 0xDE; vk++)
+            if (us_char(vk, 0, 0) == (int)ks) return vk;
     if (ks >= 0xffbe && ks <= 0xffc9) return 0x70 + (int)(ks - 0xffbe);
     for (size_t i = 0; i < sizeof named / sizeof named[0]; i++)
         if (named[i][0] == ks) return (int)named[i][1];
@@ -271,7 +270,8 @@ static int x_vk(XKeyEvent *e) {
 /* libX11's XNextEvent as Mono's Windows Forms calls it (routed here by build.sh): a key of the X
    keyboard first goes through the hook chain; one a hook swallowed becomes an event Mono ignores. */
 int win32_XNextEvent(void *display, XEvent *ev) {
-    int (*next)(void *, XEvent *) = x11("XNextEvent");
+    static int (*next)(void *, XEvent *);
+    if (!next) next = x11("XNextEvent");
     int r = next(display, ev), vk;
     if ((ev->type == KeyPress || ev->type == KeyRelease) && nhooks > 0 && (vk = x_vk(&ev->xkey)) != 0
         && run_hooks(vk, (int)ev->xkey.keycode - 8, ev->type == KeyRelease ? KEYEVENTF_KEYUP : 0, 0, 0) != 0)
