@@ -70,11 +70,11 @@ Public Class INIFile
             Do While reader.Peek() >= 0
                 '得到行，修整它，检测区域
                 Dim line As String = reader.ReadLine().Trim()
-                ' Any trimmed line starting with a bracket counts as a section. The first and last
-                ' characters are dropped, so "[Main]" gives "Main".
+                ' Any trimmed line starting with a bracket counts as a section. Its name runs up to
+                ' the closing bracket, so "[Main] ;note" gives "Main".
                 If line.StartsWith("[") Then
                     '截断中括号[]的部分
-                    keys.Add(line.Substring(1, line.Length - 2))
+                    keys.Add(line.Substring(1).Split("]"c)(0))
                 End If
             Loop
         End Using

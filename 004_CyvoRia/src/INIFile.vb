@@ -26,7 +26,7 @@ Public Class INIFile
             sline = sline.Trim
 
             If sline.StartsWith("[") Then
-                glist.Add(sline.Substring(1, sline.Length - 2))
+                glist.Add(sline.Substring(1).Split("]"c)(0))
             End If
 
         End While

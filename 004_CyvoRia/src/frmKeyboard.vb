@@ -24,7 +24,8 @@ Partial Public Class frmKeyboard
     ''' <summary>
     ''' Handles key messages from the system keyboard hook. Returning 1 swallows the event so no
     ''' later hook or window sees it; anything else goes on through CallNextHookEx. While KeyFlag is
-    ''' False every event passes through untouched.
+    ''' False every event passes through untouched, as does every key that a program typed (the
+    ''' injected flag, &amp;H10, in the record's flags at offset 8), such as a keyboard driver's output.
     ''' </summary>
     Private Function HookCallback(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 
@@ -32,7 +33,7 @@ Partial Public Class frmKeyboard
 
         If (nCode >= 0) And _
            ((wParam = WM_KEYDOWN) Or (wParam = WM_KEYUP) Or (wParam = WM_SYSKEYDOWN) Or (wParam = WM_SYSKEYUP)) And _
-           (KeyFlag = True) Then
+           (KeyFlag = True) And ((Marshal.ReadInt32(lParam, 8) And &H10) = 0) Then
 
             ' The first 32-bit field of the low-level hook record at lParam is the virtual-key
             ' code. Modifiers arrive as their left and right codes, which is why the cases below
@@ -375,11 +376,12 @@ Partial Public Class frmKeyboard
 
                     End If
 
-                ' Every other key is swallowed on both down and up, and on key-down a fresh
-                ' down/up pair is injected in its place.
+                ' Every other key is swallowed on both down and up, and on key-down (a system
+                ' key-down too, as F10 and keys pressed with Alt held arrive) a fresh down/up pair
+                ' is injected in its place.
                 Case Else
 
-                    If wParam = WM_KEYDOWN Then
+                    If wParam = WM_KEYDOWN Or wParam = WM_SYSKEYDOWN Then
 
                         KeyFlag = False
                         ' Flag 1 sends an extended key-down and flag 3 the matching extended

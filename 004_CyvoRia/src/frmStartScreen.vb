@@ -211,6 +211,7 @@ Public Class frmStartScreen
         regkey.SetValue("ImageForeColor", ImageForeColor.ToArgb)
         regkey.SetValue("ImageBorderColor", ImageBorderColor.ToArgb)
         regkey.SetValue("TextColor", TextColor.ToArgb)
+        regkey.Close()
         ' Start with Windows is the "CyvoRia" value under the per-user Run key, holding this
         ' executable's path. It is removed only if present, so DeleteValue is never asked to
         ' delete a missing value.
@@ -453,7 +454,7 @@ Public Class frmStartScreen
                 SetScreenUI(UISequentialChar)
             Case 2
                 Randomize()
-                Dim i As Integer = CInt(12 * Rnd() + 1)
+                Dim i As Integer = CInt(Int(12 * Rnd()) + 1)
                 SetScreenUI(i)
             Case Else
         End Select
@@ -634,7 +635,11 @@ Public Class frmStartScreen
         ' keyboard handler then installs the driver for the already chosen encoding.
         cbEncoding.SelectedIndex = Encoding
         cbKeyboard.SelectedIndex = KeyboardDriver
-        cbOnscreenKeyboard.SelectedIndex = OnScreenKeyboard
+        ' The saved value is the combo index; no on-screen keyboard is open yet, so the handler
+        ' starts from 0 and opens the saved one.
+        Dim SavedOSK As Byte = OnScreenKeyboard
+        OnScreenKeyboard = False
+        cbOnscreenKeyboard.SelectedIndex = SavedOSK
         CMenuAutoCorrect.Checked = AutoCorrect
         CMenuTamilNumbers.Checked = TamNUM
         CMenuEnableHotKey.Checked = EnableHotKey

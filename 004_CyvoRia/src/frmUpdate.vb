@@ -34,7 +34,8 @@ Public Class frmUpdate
     Private Sub client_ProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs)
         Dim bytesIn As Long = e.BytesReceived
         Dim totalBytes As Long = e.TotalBytesToReceive
-        Dim percentage As Double = bytesIn / totalBytes * 100
+        ' A server that sends no length gives -1, and the bar then stays at 0.
+        Dim percentage As Double = If(totalBytes > 0, bytesIn / totalBytes * 100, 0)
         lblCompleted.Text = Math.Truncate((bytesIn / 1024)).ToString & " KB out of " & Math.Truncate((totalBytes / 1024)).ToString & " KB received."
         pbstatus.Value = Integer.Parse(Math.Truncate(percentage).ToString())
         lblPercent.Text = pbstatus.Value & "% completed."
@@ -45,19 +46,20 @@ Public Class frmUpdate
     Private Sub client_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         If Not e.Cancelled Then
             Try
+                ' A failed download is reported as the failures below are; nothing is started.
+                If e.Error IsNot Nothing Then Throw e.Error
                 Process.Start(filedownload)
                 Dim conect As String = "Server=db.updates.example; Database=cyvoria; User Id=<db-user>; password=<db-password>"
-                Dim sqlconection As New SqlConnection(conect)
-                sqlconection.Open()
-                Dim cmd As New SqlCommand
+                Using sqlconection As New SqlConnection(conect)
+                    sqlconection.Open()
+                    Using cmd As New SqlCommand
 
-                cmd.Connection = sqlconection
-                cmd.CommandText = "INSERT INTO UPDOWN VALUES (@version, sysdatetime())"
-                cmd.Parameters.AddWithValue("@version", My.Application.Info.Version.ToString)
-                cmd.ExecuteNonQuery()
-                cmd.Dispose()
-                sqlconection.Close()
-                sqlconection.Dispose()
+                        cmd.Connection = sqlconection
+                        cmd.CommandText = "INSERT INTO UPDOWN VALUES (@version, sysdatetime())"
+                        cmd.Parameters.AddWithValue("@version", My.Application.Info.Version.ToString)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End Using
                 DialogResult = System.Windows.Forms.DialogResult.OK
             Catch ex As Exception
                 'just to be sure something is wrong

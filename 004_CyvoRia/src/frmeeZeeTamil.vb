@@ -158,6 +158,7 @@ Public Class frmeeZeeTamil
                 SetButtonFont(ButtonMei1.Font.Name, 14, mnuBold.Checked)
         End Select
 
+        objreg.Close()
         objreg = Registry.CurrentUser.OpenSubKey("Software\CyvoRia\eeZeeTamilKeyboard\Window", True)
 
         If Not objreg Is Nothing Then
@@ -193,6 +194,7 @@ Public Class frmeeZeeTamil
 
         ' A minimised window reports an off-screen position, so only a restored position is saved.
         If Not Me.WindowState = FormWindowState.Minimized Then
+            objreg.Close()
             objreg = Registry.CurrentUser.OpenSubKey("Software\CyvoRia\eeZeeTamilKeyboard\Window", True)
 
             If objreg Is Nothing Then
@@ -577,8 +579,10 @@ Public Class frmeeZeeTamil
             ' ButtonModifier6_Click.
             Keybrd.SendKeys(ChrW(PrevKeyValue))
 
-            PrevPrevKeyType = PrevKeyType
-            PrevPrevKeyValue = PrevKeyValue
+            ' A backspace takes off the sign and leaves the consonant, so that is the state to
+            ' fall back to.
+            PrevPrevKeyType = Mei
+            PrevPrevKeyValue = AscW(sender.Tag)
 
             PrevKeyType = UyirMei
             PrevKeyValue = AscW(sender.Tag)

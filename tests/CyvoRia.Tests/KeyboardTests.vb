@@ -59,6 +59,32 @@ Public Class KeyboardTests
         Assert.StartsWith(Typed(), Kb.ButtonH.Text)
     End Sub
 
+    ' Presses Keys (xdotool's names) on the X keyboard into the open keyboard window, as a user types
+    ' them, and lets the program read them.
+    Private Sub TypeOnTheKeyboard(ByVal Keys As String)
+        Dim Kb As frmKeyboard = Global.CyvoRia.My.MyProject.Forms.frmKeyboard
+        Dim p As Point = Kb.PointToScreen(New Point(Kb.ClientSize.Width - 20, 10))
+        Process.Start("xdotool", "mousemove " & p.X & " " & p.Y & " click 1 key --delay 100 " & Keys).WaitForExit()
+        Dim t = Stopwatch.StartNew()
+        While t.ElapsedMilliseconds < 1500
+            Application.DoEvents()
+        End While
+    End Sub
+
+    ' Typed keys go through the keyboard's hook to the driver, whose letters and backspaces pass the hook.
+    <Fact>
+    Public Sub TypedKeysGiveTheDriversLetters()
+        TypeOnTheKeyboard("a m m a a")
+        Assert.Equal("அம்மா", Typed())
+    End Sub
+
+    ' Keys pressed with Alt held arrive as system key-downs; the hook types them again like the others.
+    <Fact>
+    Public Sub AKeyPressedWithAltHeldReachesTheApplication()
+        TypeOnTheKeyboard("alt+f")
+        Assert.Equal("f", Typed())
+    End Sub
+
     <Fact>
     Public Sub ClosingTheKeyboardResetsTheStartScreensChoice()
         Global.CyvoRia.My.MyProject.Forms.frmKeyboard.Close()

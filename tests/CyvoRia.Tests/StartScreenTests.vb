@@ -61,18 +61,39 @@ Public Class StartScreenTests
         Assert.Equal("அம்மா", File.ReadAllText(typed))
     End Sub
 
-    <Fact>
-    Public Sub EeZeeTamilKeysJoinIntoSyllables()
+    ' The second: a backspace after a consonant with a prefix sign (ெ) takes off the sign only.
+    <Theory>
+    <InlineData("ButtonUyir1 ButtonMei10 ButtonModifierAyutham ButtonMei10 ButtonModifier1", "அம்மா")>
+    <InlineData("ButtonUyir1 ButtonModifier6 ButtonMei10 ButtonBackSpace ButtonMei10", "அமம")>
+    Public Sub EeZeeTamilKeysJoinIntoSyllables(ByVal Keys As String, ByVal Expected As String)
         Dim typed As String = Path.Combine(Temp, "typed.txt")
         Environment.SetEnvironmentVariable("WIN32_FOREGROUND_TEXT", typed)
         File.Delete(typed)
         Dim kb As New frmeeZeeTamil
         kb.Show()
-        For Each key As Button In {kb.ButtonUyir1, kb.ButtonMei10, kb.ButtonModifierAyutham, kb.ButtonMei10, kb.ButtonModifier1}
-            key.PerformClick()
+        For Each key As String In Keys.Split(" "c)
+            CType(kb.Controls.Find(key, True)(0), Button).PerformClick()
         Next
         kb.Close()
-        Assert.Equal("அம்மா", File.ReadAllText(typed))
+        Assert.Equal(Expected, File.ReadAllText(typed))
+    End Sub
+
+    ' Closing with the Phonetic keyboard open saves its combo index, 2; the next start opens it again.
+    ' The start screen stays up: under Mono a worker's fade-out started during Load runs off the UI
+    ' thread (InvokeRequired is False there) and hangs the program.
+    <Fact>
+    Public Sub AKeyboardLeftOpenOpensAgainAtTheNextStart()
+        StartScreen().Close()
+        Dim settings As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\CyvoRia", True)
+        settings.SetValue("OSK", CByte(2))
+        settings.SetValue("MinimizeAfterOSK", False)
+        Dim frm = StartScreen()
+        Try
+            Assert.True(Global.CyvoRia.My.MyProject.Forms.frmKeyboard.Visible)
+        Finally
+            frm.cbOnscreenKeyboard.SelectedIndex = 0
+            frm.NotifyIconCyvoRia.Visible = False
+        End Try
     End Sub
 
     <Fact>
@@ -132,6 +153,72 @@ Public Class StartScreenTests
         Assert.Equal(0, frm.cbKeyboard.SelectedIndex)
         Assert.Equal(3, frm.cbKeyboard.Items.Count)
         frm.cbEncoding.SelectedIndex = 1
+    End Sub
+
+    ' frmUpdate downloading through the HTTP proxy at Port, with Watch called on each tick of a timer
+    ' until the message box it ends with is up: that box's text.
+    Private Shared Function RunUpdate(ByVal Port As Integer, Optional ByVal Watch As Action(Of frmUpdate) = Nothing) As String
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & Port)
+        File.Delete(Path.Combine(Path.GetTempPath(), "cyvoriasetup.exe"))
+        Dim dlg As New frmUpdate
+        Dim text As String = Nothing
+        Dim t As New Timer With {.Interval = 20}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                               If box Is Nothing Then
+                                   If Watch IsNot Nothing Then Watch(dlg)
+                                   Return
+                               End If
+                               t.Stop()
+                               text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+                               box.Close()
+                           End Sub
+        t.Start()
+        dlg.ShowDialog()
+        Return text
+    End Function
+
+    ' No proxy listens at the port: the download's own error is shown, and the missing file is not started.
+    <Fact>
+    Public Sub AFailedUpdateDownloadShowsItsError()
+        Dim port As Integer = 18766
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+        Dim expected As String = Nothing
+        Try
+            Call New WebClient().DownloadData("http://www.updates.example/files/cyvoriasetup.exe")
+        Catch ex As WebException
+            expected = ex.Message
+        End Try
+        Assert.Equal(expected, RunUpdate(port))
+    End Sub
+
+    ' A server that sends no length: while the first KB is in, the progress shows 0%.
+    <Fact>
+    Public Sub AnUpdateOfUnknownLengthShowsItsProgress()
+        Dim server As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        server.Start()
+        Dim seen As New Threading.ManualResetEvent(False)
+        Dim serve As New Threading.Thread(Sub()
+                                              Using c = server.AcceptTcpClient(), s = c.GetStream()
+                                                  Dim r As New StreamReader(s)
+                                                  Do While r.ReadLine() <> ""
+                                                  Loop
+                                                  Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & vbCrLf)
+                                                  s.Write(head, 0, head.Length)
+                                                  s.Write(New Byte(1023) {}, 0, 1024)
+                                                  seen.WaitOne(10000)
+                                              End Using
+                                          End Sub)
+        serve.Start()
+        Dim title As String = Nothing
+        RunUpdate(CType(server.LocalEndpoint, IPEndPoint).Port, Sub(dlg)
+                                                                    If title Is Nothing AndAlso dlg.lblCompleted.Text.StartsWith("1 KB") Then
+                                                                        title = dlg.Text
+                                                                        seen.Set()
+                                                                    End If
+                                                                End Sub)
+        server.Stop()
+        Assert.Equal("CyvoRia Update Downloading... 0%", title)
     End Sub
 
     <Fact>
