@@ -62,6 +62,7 @@ Public Class frmMyEncoding
         Next
         ' The font originally selected into the DC is restored before the DC is released.
         SelectObject(Hdc, OldObject)
+        DeleteObject(OldFont)
         Marshal.FreeHGlobal(Pointer)
         G.ReleaseHdc(Hdc)
         G.Dispose()
@@ -94,6 +95,10 @@ Public Class frmMyEncoding
 
     <DllImport("gdi32.dll")> _
     Public Shared Function SelectObject(hDc As IntPtr, hObject As IntPtr) As IntPtr
+    End Function
+
+    <DllImport("gdi32.dll")> _
+    Public Shared Function DeleteObject(hObject As IntPtr) As Boolean
     End Function
 
     Public Sub SaveCharsToFile(ByVal FileName As String)
@@ -228,8 +233,9 @@ Public Class frmMyEncoding
     Private Sub LoadMenu_Click(sender As Object, e As EventArgs)
         If TypeOf sender Is ToolStripMenuItem Then
             Dim selectedItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
-            LoadMyEncoding(selectedItem.Text)
+            ' Loads as the Load button does, which first offers to save unsaved edits.
             cboMyEncodingsList.SelectedIndex = cboMyEncodingsList.Items.IndexOf(selectedItem.Text)
+            btnLoad_Click(sender, e)
         End If
     End Sub
 
@@ -490,11 +496,14 @@ Public Class frmMyEncoding
             MsgBox("Please Select Encoding First")
             Exit Sub
         End If
+        Dim EncName As String = cboMyEncodingsList.SelectedItem.ToString
         If ContentChanged Then
             Dim res As MsgBoxResult = MsgBox("Do you want to save", MsgBoxStyle.YesNoCancel)
             If res = MsgBoxResult.Yes Then
                 tsStatus.Text = "Saving Please wait..."
                 SaveCharsToFile(folder & EncodingName & ".enc")
+                ' Saving selects the saved encoding in the combo, so the chosen one is selected again.
+                cboMyEncodingsList.SelectedItem = EncName
             ElseIf res = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -571,6 +580,8 @@ Public Class frmMyEncoding
     End Sub
 
     Private Sub dgCharacters_SelectionChanged(sender As Object, e As EventArgs) Handles dgCharacters.SelectionChanged
+        ' Close, Delete and New clear the rows, which leaves no current cell.
+        If dgCharacters.CurrentCell Is Nothing Then Exit Sub
         ' This is true only for row 0, which has no row above it to show.
         If dgCharacters.CurrentCell.RowIndex = 0 And dgCharacters.CurrentCell.RowIndex Mod 2 = 0 Then
 
@@ -637,6 +648,7 @@ Public Class frmMyEncoding
         End If
         Dim res As MsgBoxResult = MsgBox("Are you sure want to delete " & cboMyEncodingsList.SelectedItem.ToString & " Encoding?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
         If res = MsgBoxResult.Yes Then
+            Dim DeletedName As String = cboMyEncodingsList.SelectedItem.ToString
             'Delete Entry in INI file
             Dim setting As New INIFile(folder & "MyEncoding.ini")
             setting.DeleteString(cboMyEncodingsList.SelectedItem)
@@ -650,6 +662,10 @@ Public Class frmMyEncoding
 
             'Remove from Combo
             cboMyEncodingsList.Items.RemoveAt(cboMyEncodingsList.SelectedIndex)
+            EncodingAddedorDeleted = True
+
+            ' The encoding that is loaded stays, with its edits, unless it is the one deleted.
+            If DeletedName <> EncodingName Then Exit Sub
 
             'Clear Datagrid's and other controls
             EncodingName = ""
@@ -659,7 +675,6 @@ Public Class frmMyEncoding
             dgCharacters.Columns.Clear()
             dgFontView.Rows.Clear()
             ContentChanged = False
-            EncodingAddedorDeleted = True
             btnSave.Enabled = False
             mnuFileSave.Enabled = False
             btnClose.Enabled = False
@@ -814,6 +829,7 @@ Public Class frmMyEncoding
                 SaveCharsToFile(folder & EncodingName & ".enc")
             ElseIf res = MsgBoxResult.Cancel Then
                 e.Cancel = True
+                Exit Sub
             End If
         End If
 
@@ -847,7 +863,8 @@ Public Class frmMyEncoding
     End Sub
 
     Private Sub dgFontView_SelectionChanged(sender As Object, e As EventArgs) Handles dgFontView.SelectionChanged
-        If dgFontView.SelectedCells.Count > 0 Then
+        ' The last row's cells past the font's last character are empty.
+        If dgFontView.SelectedCells.Count > 0 AndAlso dgFontView.SelectedCells(0).Value IsNot Nothing Then
             ' Shows the UTF-16 code unit in hex. For example, க shows as B95.
             lblValue.Text = Hex(AscW(dgFontView.SelectedCells(0).Value))
         Else

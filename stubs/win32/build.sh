@@ -10,7 +10,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 out="$here/bin"; lib="$out/libwin32.so"
 # The called members each Windows DLL routes here; user32.dll is routed here whole.
 kernel32="WritePrivateProfileString WritePrivateProfileStringA WritePrivateProfileSection GetModuleHandle"
-gdi32="SelectObject GetFontUnicodeRanges"
+gdi32="SelectObject GetFontUnicodeRanges DeleteObject"
 mkdir -p "$out"
 if [ -f "$lib" ] && [ -f "$out/etc/mono/config" ] && [ -z "$(find "$here" -maxdepth 1 -newer "$lib" \( -name '*.c' -o -name 'build.sh' \))" ]; then
     exit 0

@@ -4,7 +4,7 @@
      way Windows does (strings arrive as UTF-8 under Mono).
    - gdi32 SelectObject and GetFontUnicodeRanges: the font selected into a DC is a libgdiplus font
      (what Mono's Font.ToHfont() hands over); its family comes from libgdiplus and its character
-     coverage from fontconfig. */
+     coverage from fontconfig. DeleteObject: that font is the Font's own and goes with it. */
 #include <dlfcn.h>
 #include <stdint.h>
 #include <stdio.h>
@@ -194,6 +194,11 @@ void *SelectObject(void *dc, void *obj)
     }
     if (obj && free_slot >= 0) { selected[free_slot].dc = dc; selected[free_slot].obj = obj; }
     return NULL;
+}
+
+int DeleteObject(void *obj)
+{
+    return obj != NULL;
 }
 
 static void *gdiplus(const char *name)

@@ -35,6 +35,39 @@ Public Class MyEncodingTests
         Next
     End Sub
 
+    ' An answer that presses the dialog's button with this text.
+    Private Shared Function Press(ByVal Text As String) As Action(Of Form)
+        Return Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = Text).PerformClick()
+    End Function
+
+    ' Text into the first glyph cell, as Insert puts it there.
+    Private Shared Sub Edit(ByVal frm As frmMyEncoding, ByVal Text As String)
+        frm.dgCharacters.CurrentCell = frm.dgCharacters(0, 1)
+        frm.txtCharacter.Text = Text
+        frm.btnInsert.PerformClick()
+    End Sub
+
+    ' New (named Name, font Lohit Tamil), Texts into the glyph cells from the first, then Save, waited for.
+    Private Sub NewSaved(ByVal frm As frmMyEncoding, ByVal Name As String, ByVal ParamArray Texts() As String)
+        Answer(Sub(f)
+                   Dim dlg = DirectCast(f, dlgNew)
+                   dlg.txtEncodingName.Text = Name
+                   dlg.cboFonts.SelectedItem = "Lohit Tamil"
+                   dlg.OK_Button.PerformClick()
+               End Sub)
+        frm.btnNew.PerformClick()
+        frm.dgCharacters.CurrentCell = frm.dgCharacters(0, 1)
+        For Each Text As String In Texts
+            frm.txtCharacter.Text = Text
+            frm.btnInsert.PerformClick()
+        Next
+        frm.btnSave.PerformClick()
+        Dim until As Date = Now.AddSeconds(10)
+        Do While frm.tsStatus.Text <> "File Saved" And Now < until
+            Application.DoEvents()
+        Loop
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         ticker.Dispose()
         Directory.Delete(dir, True)
@@ -44,24 +77,8 @@ Public Class MyEncodingTests
     Public Sub NewFillSaveThenLoadInAFreshForm()
         Dim frm As New frmMyEncoding
         frm.Show()
-        Answer(Sub(f)
-                   Dim dlg = DirectCast(f, dlgNew)
-                   dlg.txtEncodingName.Text = "t1"
-                   dlg.cboFonts.SelectedItem = "Lohit Tamil"
-                   dlg.OK_Button.PerformClick()
-               End Sub)
-        frm.btnNew.PerformClick()
+        NewSaved(frm, "t1", "கா", ChrW(&HE012))
         Assert.Equal(1, answered.Count)
-        frm.dgCharacters.CurrentCell = frm.dgCharacters(0, 1)
-        frm.txtCharacter.Text = "கா"
-        frm.btnInsert.PerformClick()
-        frm.txtCharacter.Text = ChrW(&HE012)
-        frm.btnInsert.PerformClick()
-        frm.btnSave.PerformClick()
-        Dim until As Date = Now.AddSeconds(10)
-        Do While frm.tsStatus.Text <> "File Saved" And Now < until
-            Application.DoEvents()
-        Loop
         frm.Close()
 
         Dim fresh As New frmMyEncoding
@@ -72,6 +89,52 @@ Public Class MyEncodingTests
         Assert.Equal(ChrW(&HE012), fresh.dgCharacters(1, 1).Value)
         Assert.Equal("Lohit Tamil", fresh.lblFont.Text)
         fresh.Close()
+    End Sub
+
+    ' Over unsaved edits of T2, loading T1 from the Load menu asks first, as the Load button does:
+    ' Cancel keeps the edits, Yes saves them and loads T1.
+    <Theory>
+    <InlineData("Cancel", "கி")>
+    <InlineData("Yes", "கா")>
+    Public Sub LoadMenuAsksBeforeUnsavedEditsAreLost(ByVal Choice As String, ByVal Expected As String)
+        Dim frm As New frmMyEncoding
+        frm.Show()
+        NewSaved(frm, "t1", "கா")
+        NewSaved(frm, "t2", "கீ")
+        Edit(frm, "கி")
+        Answer(Press(Choice))
+        frm.mnuFileLoad.DropDownItems(0).PerformClick()
+        Assert.Equal(Expected, frm.dgCharacters(0, 1).Value)
+        Answer(Press("No"))
+        frm.Close()
+    End Sub
+
+    ' Deleting another encoding leaves the loaded one with its unsaved edits.
+    <Fact>
+    Public Sub DeletingAnotherEncodingKeepsTheLoadedOne()
+        Dim frm As New frmMyEncoding
+        frm.Show()
+        NewSaved(frm, "t1", "கா")
+        NewSaved(frm, "t2", "கா")
+        Edit(frm, "கி")
+        frm.cboMyEncodingsList.SelectedItem = "T1"
+        Answer(Press("Yes"))
+        frm.btnDelete.PerformClick()
+        Assert.Equal({"T2"}, frm.cboMyEncodingsList.Items.Cast(Of String))
+        Assert.Equal("கி", frm.dgCharacters(0, 1).Value)
+        Answer(Press("No"))
+        frm.Close()
+    End Sub
+
+    ' An empty cell at the end of the font view shows no code.
+    <Fact>
+    Public Sub AnEmptyFontViewCellShowsNoCode()
+        Dim frm As New frmMyEncoding
+        frm.Show()
+        NewSaved(frm, "t1", "கா")
+        frm.dgFontView.CurrentCell = frm.dgFontView(9, frm.dgFontView.RowCount - 1)
+        Assert.Equal("", frm.lblValue.Text)
+        frm.Close()
     End Sub
 
     <Fact>
