@@ -186,7 +186,7 @@ Partial Public Class frmMaatri
                                 If nextCode = 161 Then
                                     mText = mText + "ொ"
                                     Counter = Counter + 1
-                                ElseIf nextCode = 170 Or nextCode = 199 Then
+                                ElseIf nextCode = 170 Then
                                     mText = mText + "ௌ"
                                     Counter = Counter + 1
                                 Else

@@ -23,6 +23,7 @@ Partial Public Class frmMaatri
     Private Sub OpenThread()
         If rtxtSource.InvokeRequired Then
             rtxtSource.Invoke(New OpenThreadDelegate(AddressOf OpenThread))
+            Exit Sub
         Else
             OpenFileDialog.Filter = "Text files (*.txt)|*.txt|Rich Text files (*.rtf)|*.rtf|Microsoft Word 97-2003 Document (*.doc)|*.doc|Microsoft Word Document (*.docx) |*.docx"
             ' Clears the previous name so the dialog opens with an empty file name.
@@ -40,10 +41,11 @@ Partial Public Class frmMaatri
                     ' selected, copied to the clipboard and pasted in, so the clipboard's rich
                     ' text carries the formatting. This replaces whatever the clipboard held.
                     Case 3, 4
+                        Dim objApp As Word.Application = Nothing
                         Try
-                            Dim objApp As New Word.Application
+                            objApp = New Word.Application
                             objApp.Visible = False
-                            Dim objDoc As New Word.Document
+                            Dim objDoc As Word.Document
                             objDoc = objApp.Documents.Open(OpenFileDialog.FileName)
                             objDoc.Select()
                             objApp.Selection.Copy()
@@ -57,15 +59,16 @@ Partial Public Class frmMaatri
                             objDoc = Nothing
                             objApp.Quit()
                         Catch ex As Exception
+                            ' Word is quit after a failed open or copy as well.
+                            If objApp IsNot Nothing Then objApp.Quit()
                             MsgBox(ex.Message)
                         End Try
 
                 End Select
             End If
         End If
-        ' Reached twice when started from mnuOpen_Click: once inside the marshalled call, and
-        ' again on the worker after Invoke returns. Both passes set the same values, and the first
-        ' already frees trd.
+        ' Reached once, inside the marshalled call; the worker only waits for it, so it never
+        ' clears trd after a new job has taken it.
         SetStatusText("Ready")
         trd = Nothing
     End Sub
@@ -161,9 +164,10 @@ Partial Public Class frmMaatri
             'find the local chars
             If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtbdummy.TextLength - 1 Then
                 ' Selects from the start of the current word up to, but not including, the
-                ' separator, then moves m past the separator. Example: for "ab cd", at i = 2 this
-                ' selects (0, 2) = "ab" and m becomes 3.
-                rtbdummy.Select(m, i - m)
+                ' separator (the last character is taken when it is no separator), then moves m
+                ' past the separator. Example: for "ab cd", at i = 2 this selects (0, 2) = "ab" and
+                ' m becomes 3; at i = 4 it selects (3, 2) = "cd".
+                rtbdummy.Select(m, If(slco = 32 Or slco = 10 Or slco = 13, i, i + 1) - m)
                 m = i + 1
                 ' The scan resumes at k, just past the previous source word, and Exit For ends it
                 ' after one word. Each converted word therefore takes exactly one source word's
@@ -171,7 +175,7 @@ Partial Public Class frmMaatri
                 For j As Integer = k To rtxtdummy.TextLength - 1
                     Dim slcs As Integer = AscW(rtxtdummy.Text.Substring(j, 1))
                     If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtxtdummy.TextLength - 1 Then
-                        rtxtdummy.Select(k, j - k)
+                        rtxtdummy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
                         ' SelectionFont is Nothing when the selected range holds more than one
                         ' font. The selection is shortened by one character from its end until a
                         ' single font covers it, so a mixed word takes the format of its leading
@@ -256,15 +260,15 @@ Partial Public Class frmMaatri
             Dim slco As Integer = AscW(rtxtdummy.Text.Substring(i, 1))
             'find the local chars
             If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtdummy.TextLength - 1 Then
-                rtxtdummy.Select(m, i - m)
+                rtxtdummy.Select(m, If(slco = 32 Or slco = 10 Or slco = 13, i, i + 1) - m)
                 m = i + 1
                 For j As Integer = k To rtbdummy.TextLength - 1
                     Dim slcs As Integer = AscW(rtbdummy.Text.Substring(j, 1))
                     If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtbdummy.TextLength - 1 Then
-                        rtbdummy.Select(k, j - k)
+                        rtbdummy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
                         While rtxtdummy.SelectionFont Is Nothing
                             Dim len As Integer = rtxtdummy.SelectionLength
-                            rtxtdummy.Select(m, len - 1)
+                            rtxtdummy.Select(rtxtdummy.SelectionStart, len - 1)
                         End While
                         k = j + 1
                         Try

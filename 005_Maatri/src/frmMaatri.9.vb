@@ -18,6 +18,7 @@ Partial Public Class frmMaatri
     Private Sub SaveThread()
         If rtxtConvert.InvokeRequired Then
             rtxtConvert.Invoke(New SaveThreadDelegate(AddressOf SaveThread))
+            Exit Sub
         Else
             SaveFileDialog.Filter = "Text file (*.txt)|*.txt|Rich Text File (*.rtf) |*.rtf"
             If SaveFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -30,7 +31,8 @@ Partial Public Class frmMaatri
                 End If
             End If
         End If
-        ' Runs twice: inside the marshalled call, then again on the worker after Invoke returns.
+        ' Runs once, inside the marshalled call; the worker only waits for it, so it never clears
+        ' trd after a new job has taken it.
         SetStatusText("Ready")
         trd = Nothing
     End Sub

@@ -108,6 +108,7 @@ Partial Public Class frmMaatri
 
         ' Opened read-only. This key exists only after a save made while the window was not
         ' minimized, and SaveSettings writes all four values together.
+        RKey.Close()
         RKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Lanrorix Tamil\Maatri\Window")
         If Not RKey Is Nothing Then
             Me.Top = CInt(RKey.GetValue("Top"))
@@ -116,7 +117,6 @@ Partial Public Class frmMaatri
             Me.Width = CInt(RKey.GetValue("Width"))
         End If
 
-        ' Only the key held last is closed here.
         If Not RKey Is Nothing Then
             RKey.Close()
             RKey = Nothing
@@ -152,6 +152,7 @@ Partial Public Class frmMaatri
         ' A minimized form reports its off-screen placeholder position. Saving that would reopen
         ' the window out of view, so the last normal bounds are kept instead.
         If Me.WindowState <> FormWindowState.Minimized Then
+            RKey.Close()
             RKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Lanrorix Tamil\Maatri\Window", True)
             If RKey Is Nothing Then
                 RKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Lanrorix Tamil\Maatri\Window")

@@ -111,6 +111,12 @@ Public Class MaatriTests
         Assert.Equal(Sample, Convert(encoding, 0, encoded).TrimEnd(" "c))
     End Sub
 
+    ' TSCII ெ, வ, ள, ி is the word வெளி: ள after the consonant stays ள (TSCII writes the au mark as 170).
+    <Fact>
+    Public Sub TsciiLaAfterAnESignStaysLa()
+        Assert.Equal("வெளி ", Convert(7, 0, ChrW(166) & ChrW(197) & ChrW(199) & ChrW(162)))
+    End Sub
+
     <Fact>
     Public Sub TabToBhaminiGoesThroughUnicode()
         Dim tab = Convert(0, 6, Sample)
