@@ -46,11 +46,14 @@ Module NUMinWords
                     End If
                 Else
                     ' A final ஒன்று is swapped for ஒரு before the unit word, as in twenty-one
-                    ' crore. ஒன்று is five UTF-16 characters, hence the 5.
+                    ' crore, where Join has merged it into ...ொன்று. Both are five UTF-16
+                    ' characters, hence the 5.
                     tempWord = GetPartWord(CLng(Left(tempNum, (length Mod 7))))
                     If Right(tempWord, 5) = "ஒன்று" Then
                         tempWord = Left(tempWord, (Len(tempWord) - 5))
                         tempWord = tempWord & "ஒரு"
+                    ElseIf Right(tempWord, 5) = "ொன்று" Then
+                        tempWord = Left(tempWord, (Len(tempWord) - 5)) & "ொரு"
                     End If
                     If CDbl(Right(tempNum, (length - (length Mod 7)))) = 0 Then
                         If length > 14 Then

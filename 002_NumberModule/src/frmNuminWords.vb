@@ -32,6 +32,8 @@ Public Class frmNuminWords
         If txtNumber.TextLength > 0 Then
             btnGet.Enabled = True
             btnClear.Enabled = True
+        Else
+            btnGet.Enabled = False
         End If
     End Sub
 
@@ -71,11 +73,13 @@ Public Class frmNuminWords
     Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
 
         Try
-            ' A number too large for Long throws, and the previous result stays.
+            ' A number too large for Long throws; that clears the previous result and says why.
             txtInWords.Text = GetNumberinWords(txtNumber.Text)
             btnCopy.Enabled = True
         Catch ex As Exception
-
+            txtInWords.Clear()
+            btnCopy.Enabled = False
+            MsgBox(ex.Message)
         End Try
     End Sub
 

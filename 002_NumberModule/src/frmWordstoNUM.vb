@@ -34,6 +34,8 @@ Public Class frmWordstoNUM
         If txtInWords.TextLength > 0 Then
             btnGet.Enabled = True
             btnClear.Enabled = True
+        Else
+            btnGet.Enabled = False
         End If
     End Sub
 
@@ -71,12 +73,14 @@ Public Class frmWordstoNUM
     Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
 
         Try
-            ' Copy is enabled only when the conversion returns without throwing; on failure the
-            ' previous result stays.
+            ' Copy is enabled only when the conversion returns without throwing; a failure clears
+            ' the previous result and says why.
             txtNumber.Text = GetWordstoNUM(txtInWords.Text)
             btnCopy.Enabled = True
         Catch ex As Exception
-
+            txtNumber.Clear()
+            btnCopy.Enabled = False
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -16,6 +16,7 @@ Public Class NumberModuleTests
         End Try
     End Sub
 
+    ' Then words it cannot read: the number before goes, and a message says why.
     <Fact>
     Public Sub GetShowsTheNumberOfTheWords()
         Dim frm As New frmWordstoNUM
@@ -25,6 +26,20 @@ Public Class NumberModuleTests
             frm.btnGet.PerformClick()
             Assert.Equal("2025", frm.txtNumber.Text)
             Assert.True(frm.btnCopy.Enabled)
+            Dim message As String = Nothing
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                   If box Is Nothing Then Return
+                                   t.Stop()
+                                   message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+                                   box.Close()
+                               End Sub
+            t.Start()
+            frm.txtInWords.Text = "இருபது xyz"
+            frm.btnGet.PerformClick()
+            Assert.Equal("", frm.txtNumber.Text)
+            Assert.Contains("xyz", message)
         Finally
             frm.Close()
         End Try
