@@ -44,6 +44,7 @@ Public Class frmSpecialCharacter
         If Not WindowState = FormWindowState.Minimized Then
             ' Ignore the value if minmized
             'Added in V100R001-1.0.3
+            objRegkey.Close()
             objRegkey = Registry.CurrentUser.OpenSubKey("Software\CyvoRia\SpecialChar\Window", True)
             If objRegkey Is Nothing Then
                 objRegkey = Registry.CurrentUser.CreateSubKey("Software\CyvoRia\SpecialChar\Window")
@@ -52,8 +53,8 @@ Public Class frmSpecialCharacter
             objRegkey.SetValue("Left", Me.Left)
             'End Add
         End If
-        ' Only the last key opened is closed here. That is the Window key if the position was
-        ' saved, otherwise the SpecialChar key.
+        ' The last key opened is closed here: the Window key if the position was saved, otherwise
+        ' the SpecialChar key.
         If objRegkey IsNot Nothing Then
             objRegkey.Close()
             objRegkey = Nothing
@@ -110,6 +111,7 @@ Public Class frmSpecialCharacter
         End If
 
         'Added in V100R001-1.0.3
+        objRegkey.Close()
         objRegkey = Registry.CurrentUser.OpenSubKey("Software\CyvoRia\SpecialChar\Window", True)
         ' The Window key exists only after a close in a non-minimized state. Until then the
         ' designer position is used.
@@ -146,7 +148,7 @@ Public Class frmSpecialCharacter
         AddRow(57612, "தமிழ் ஓம் குறியீடு", "Tamil Ohm Sign")
         AddRow(189, "அரை", "Half")
         AddRow(190, "முக்கால்", "Three fourth")
-        AddRow(186, "கால்", "Quarter")
+        AddRow(188, "கால்", "Quarter")
         AddRow(169, "காப்புரிமை குறியீடு", "Copyright Symbol")
         AddRow(8377, "இந்திய ரூபாய் குறியீடு", "Indian Ruppee Sign")
 
@@ -169,7 +171,7 @@ Public Class frmSpecialCharacter
         AddRow(&HE1A2, "அரை", "Tamil Fraction 1/2")
         AddRow(&HE1A3, "முக்கால்", "Tamil Fraction 3/4")
         AddRow(&HE1A4, "அரைவீசம்", "Tamil Fraction 1/32")
-        AddRow(&HE1A5, "வீசம்", "Tamil Fraction 1/6")
+        AddRow(&HE1A5, "வீசம்", "Tamil Fraction 1/16")
         AddRow(&HE1A6, "மூவீசம்", "Tamil Fraction 3/16")
         AddRow(&HE1A7, "அரைமா", "Tamil Fraction 1/40")
         AddRow(&HE1A8, "ஒருமா", "Tamil Fraction 1/20")
@@ -296,6 +298,7 @@ Public Class frmSpecialCharacter
         If sender.tag = 0 Then
             lstSpecialChars.Font = New System.Drawing.Font("Latha", lstSpecialChars.Font.Size)
             txtSelected.Font = New System.Drawing.Font("Latha", txtSelected.Font.Size)
+            tsStatus.Font = New System.Drawing.Font("Latha", tsStatus.Font.Size)
             Call AddUnicodeItems()
             tsStatus.Text = ""
         Else
@@ -320,13 +323,13 @@ Public Class frmSpecialCharacter
 
     Private Sub mnuHelpContent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpContent.Click
         Try
-            Dim proc1 As New Process
             ' The help file is expected next to the executable. A start failure is reported in a
-            ' message box instead of ending the program.
-            proc1.StartInfo.FileName = Application.StartupPath & "\CyvoRia.chm"
-            proc1.Start()
-            ' Dispose releases only the Process object; the help viewer keeps running.
-            proc1.Dispose()
+            ' message box instead of ending the program. Using releases only the Process object,
+            ' also after a failure; the help viewer keeps running.
+            Using proc1 As New Process
+                proc1.StartInfo.FileName = Application.StartupPath & "\CyvoRia.chm"
+                proc1.Start()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

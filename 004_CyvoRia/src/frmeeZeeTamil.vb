@@ -651,14 +651,12 @@ Public Class frmeeZeeTamil
 
         Try
 
-            Dim proc As New Process
-
-            ' The help file is opened through its file association. Dispose releases only this
-            ' process handle, not the viewer.
-            proc.StartInfo.FileName = Windows.Forms.Application.StartupPath & "\CyvoRia.chm"
-            proc.Start()
-            proc.Dispose()
-            proc = Nothing
+            ' The help file is opened through its file association. Using releases only this
+            ' process handle, also after a failure, not the viewer.
+            Using proc As New Process
+                proc.StartInfo.FileName = Windows.Forms.Application.StartupPath & "\CyvoRia.chm"
+                proc.Start()
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message)
