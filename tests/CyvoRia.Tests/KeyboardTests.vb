@@ -22,6 +22,7 @@ Public Class KeyboardTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Global.CyvoRia.My.MyProject.Forms.frmKeyboard.Close()
+        Start.cbKeyboard.SelectedIndex = 0 ' the driver goes too, with any word it was typing
         Start.NotifyIconCyvoRia.Visible = False ' minimized to the tray on opening the keyboard
     End Sub
 
