@@ -57,7 +57,7 @@ Public Class frmMyEncoding
             Range.Low = Unsign(Marshal.ReadInt16(Pointer, 16 + i * 4))
             ' High is inclusive, so it is Low + count - 1. For example, Low &H0B80 with 128 glyphs
             ' gives High &H0BFF.
-            Range.High = CType(Range.Low + Unsign(CType(Marshal.ReadInt16(Pointer, 16 + 2 + i * 4) - 1, Int16)), UInt16)
+            Range.High = Range.Low + Unsign(CType(Marshal.ReadInt16(Pointer, 16 + 2 + i * 4) - 1, Int16))
             Collection.Add(Range)
         Next
         ' The font originally selected into the DC is restored before the DC is released.
@@ -135,7 +135,7 @@ Public Class frmMyEncoding
             ' Writes exactly Header.Length lines. Header(0) must equal that count, because
             ' ReadCharsFromFile and the import code find fields by position after it.
             For i As Integer = 0 To Header.Length - 1
-                FileWrite.WriteLine(EncodeDecode.Encrypt(CType(Header(i), String)))
+                FileWrite.WriteLine(EncodeDecode.Encrypt(Header(i)))
             Next
 
             For Each s As String In chars
@@ -344,9 +344,7 @@ Public Class frmMyEncoding
         ' the last row may be partly or fully empty.
         dgFontView.Rows.Add()
         For Each item In Ranges
-            Dim low As UInt16 = item.Low
-            Dim high As UInt16 = item.High
-            For i As UInt16 = low To high
+            For i As UInt16 = item.Low To item.High
                 ' Control characters are skipped so that every cell shows a visible glyph.
                 If Char.GetUnicodeCategory(ChrW(i)) = UnicodeCategory.Control Then Continue For
                 dgFontView(col, row).Value = ChrW(i)
