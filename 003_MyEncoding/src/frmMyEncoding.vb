@@ -43,8 +43,8 @@ Public Class frmMyEncoding
     Public Function GetUnicodeRangesForFont(ByVal font As Font) As List(Of FontRange)
         Dim G As Graphics = Graphics.FromHwnd(IntPtr.Zero)
         Dim Hdc As IntPtr = G.GetHdc()
-        Dim OldFont As IntPtr = font.ToHfont()
-        Dim OldObject As IntPtr = SelectObject(Hdc, OldFont)
+        Dim HFont As IntPtr = font.ToHfont()
+        Dim OldObject As IntPtr = SelectObject(Hdc, HFont)
         ' GetFontUnicodeRanges is called twice: first with a null buffer to get the byte size of
         ' the GLYPHSET, then again to fill the buffer of that size.
         Dim Pointer As IntPtr = Marshal.AllocHGlobal(CType(GetFontUnicodeRanges(Hdc, IntPtr.Zero), Integer))
@@ -62,7 +62,7 @@ Public Class frmMyEncoding
         Next
         ' The font originally selected into the DC is restored before the DC is released.
         SelectObject(Hdc, OldObject)
-        DeleteObject(OldFont)
+        DeleteObject(HFont)
         Marshal.FreeHGlobal(Pointer)
         G.ReleaseHdc(Hdc)
         G.Dispose()
