@@ -157,8 +157,8 @@ Public Class frmMyEncoding
     Private Function ReadCharsFromFile(ByVal FileName As String) As Boolean
 
         Dim chars As New List(Of String)
-        Dim Char_Start_Index As Byte = 3
-        Dim CharCountIndex As Byte = 0
+        Dim Font_Name_Index As Byte = 3
+        Dim HeaderCountIndex As Byte = 0
         Dim Encoding_Name_Index As Byte = 1
 
         Dim FileRead As New StreamReader(FileName)
@@ -178,7 +178,7 @@ Public Class frmMyEncoding
 
         ' After the marker is removed, chars(0) is Header(0), the number of header lines. It sizes
         ' Header and locates the mapping data.
-        Dim UnicodeIndex As UShort = UShort.Parse(chars(CharCountIndex))
+        Dim UnicodeIndex As UShort = UShort.Parse(chars(HeaderCountIndex))
 
         ReDim Header(UnicodeIndex - 1)
 
@@ -189,7 +189,7 @@ Public Class frmMyEncoding
         EncodingName = chars(Encoding_Name_Index)
         ' Header index 3 is the font name, as written in btnNew_Click. FontName must be set before
         ' AddUnicodeChars, which builds a Font from it.
-        FontName = chars(Char_Start_Index)
+        FontName = chars(Font_Name_Index)
 
         SetFontforGrids()
 
