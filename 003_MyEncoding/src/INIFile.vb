@@ -59,10 +59,10 @@ Public Class INIFile
 
     '返回节点的字符串表
     Public Function GetSections() As List(Of String)
-        Dim keys As New List(Of String)
+        Dim sections As New List(Of String)
         ' A missing file yields an empty list rather than an error.
         If Not File.Exists(INIFileName) Then
-            Return keys
+            Return sections
         End If
 
         '打开文件，进行读取,不断地从Ini文件中读取行
@@ -74,12 +74,12 @@ Public Class INIFile
                 ' the closing bracket, so "[Main] ;note" gives "Main".
                 If line.StartsWith("[") Then
                     '截断中括号[]的部分
-                    keys.Add(line.Substring(1).Split("]"c)(0))
+                    sections.Add(line.Substring(1).Split("]"c)(0))
                 End If
             Loop
         End Using
 
-        Return keys
+        Return sections
     End Function
 
     '写字符串
@@ -94,7 +94,7 @@ Public Class INIFile
     End Sub
 
     '删除字符串
-    Public Sub DeleteString(ByVal Section As String)
+    Public Sub DeleteSection(ByVal Section As String)
         ' A null value pointer removes the named section together with all of its keys.
         WritePrivateProfileSection(Section, IntPtr.Zero, INIFileName)
     End Sub

@@ -649,7 +649,7 @@ Public Class frmMyEncoding
             Dim DeletedName As String = cboMyEncodingsList.SelectedItem.ToString
             'Delete Entry in INI file
             Dim setting As New INIFile(folder & "MyEncoding.ini")
-            setting.DeleteString(cboMyEncodingsList.SelectedItem)
+            setting.DeleteSection(cboMyEncodingsList.SelectedItem)
 
             'Delete File
             File.Delete(folder & cboMyEncodingsList.SelectedItem.ToString & ".enc")
