@@ -787,7 +787,7 @@ Public Class frmStartScreen
                 ' Not applies to the whole comparison, so this branch runs only when some
                 ' on-screen keyboard is open.
                 If Not OnScreenKeyboard = False Then
-                    If (OnScreenKeyboard = 10) Then
+                    If (OnScreenKeyboard = KeyboardType.eeZeeTamil) Then
                         frmeeZeeTamil.Close()
                     Else
                         frmKeyboard.Close()
@@ -810,9 +810,9 @@ Public Class frmStartScreen
                 If OnScreenKeyboard = False Then
                     Dim ThreadShowOSK As New Threading.Thread(AddressOf ShowOSK) With {.IsBackground = True}
                     ThreadShowOSK.Start()
-                    OnScreenKeyboard = 10
+                    OnScreenKeyboard = KeyboardType.eeZeeTamil
                 ElseIf OnScreenKeyboard = 2 Or OnScreenKeyboard = 3 Or OnScreenKeyboard = 1 Then
-                    OnScreenKeyboard = 10
+                    OnScreenKeyboard = KeyboardType.eeZeeTamil
                     frmKeyboard.Close()
                     Dim ThreadShowOSK As New Threading.Thread(AddressOf ShowOSK) With {.IsBackground = True}
                     ThreadShowOSK.Start()
@@ -825,7 +825,7 @@ Public Class frmStartScreen
                 If OnScreenKeyboard = False Then
                     OnScreenKeyboard = 1
                     frmKeyboard.Show()
-                ElseIf OnScreenKeyboard = 10 Then
+                ElseIf OnScreenKeyboard = KeyboardType.eeZeeTamil Then
                     OnScreenKeyboard = 1
                     frmeeZeeTamil.Close()
                     frmKeyboard.Show()
@@ -837,9 +837,9 @@ Public Class frmStartScreen
                 ' select Encoding first" and reset the keyboard. Unicode is therefore forced
                 ' before the keyboard index is set.
                 If (cbEncoding.SelectedIndex = 0) Then
-                    cbEncoding.SelectedIndex = 1
+                    cbEncoding.SelectedIndex = Unicode
                 End If
-                cbKeyboard.SelectedIndex = 1
+                cbKeyboard.SelectedIndex = DriverPhonetic
                 frmKeyboard.mnuPhonetic.Checked = True
                 frmKeyboard.mnuTypewriter.Checked = False
                 frmKeyboard.mnuTamil99.Checked = False
@@ -851,7 +851,7 @@ Public Class frmStartScreen
                 If OnScreenKeyboard = False Then
                     OnScreenKeyboard = 2
                     frmKeyboard.Show()
-                ElseIf OnScreenKeyboard = 10 Then
+                ElseIf OnScreenKeyboard = KeyboardType.eeZeeTamil Then
                     OnScreenKeyboard = 2
                     frmeeZeeTamil.Close()
                     frmKeyboard.Show()
@@ -860,9 +860,9 @@ Public Class frmStartScreen
                     frmKeyboard.SetKeyboard()
                 End If
                 If (cbEncoding.SelectedIndex = 0) Then
-                    cbEncoding.SelectedIndex = 1
+                    cbEncoding.SelectedIndex = Unicode
                 End If
-                cbKeyboard.SelectedIndex = 2
+                cbKeyboard.SelectedIndex = DriverTypewriter
                 frmKeyboard.mnuPhonetic.Checked = False
                 frmKeyboard.mnuTypewriter.Checked = True
                 frmKeyboard.mnuTamil99.Checked = False
@@ -876,7 +876,7 @@ Public Class frmStartScreen
                 If OnScreenKeyboard = False Then
                     OnScreenKeyboard = 3
                     frmKeyboard.Show()
-                ElseIf OnScreenKeyboard = 10 Then
+                ElseIf OnScreenKeyboard = KeyboardType.eeZeeTamil Then
                     OnScreenKeyboard = 3
                     frmeeZeeTamil.Close()
                     frmKeyboard.Show()
@@ -885,9 +885,9 @@ Public Class frmStartScreen
                     frmKeyboard.SetKeyboard()
                 End If
                 If (cbEncoding.SelectedIndex = 0) Then
-                    cbEncoding.SelectedIndex = 1
+                    cbEncoding.SelectedIndex = Unicode
                 End If
-                cbKeyboard.SelectedIndex = 4
+                cbKeyboard.SelectedIndex = DriverTamil99
                 frmKeyboard.mnuPhonetic.Checked = False
                 frmKeyboard.mnuTypewriter.Checked = False
                 frmKeyboard.mnuTamil99.Checked = True
@@ -994,16 +994,16 @@ Public Class frmStartScreen
             Case 0
                 CMenuKeyboardNone.Checked = True
                 cmLeftKeyboardNone.Checked = True
-            Case 1
+            Case DriverPhonetic
                 CMenuKeyboardPhonetic.Checked = True
                 cmLeftPhonetic.Checked = True
-            Case 2
+            Case DriverTypewriter
                 CMenuKeyboardTypewriter.Checked = True
                 cmLeftTypewriter.Checked = True
-            Case 3
+            Case DriverTypewriterAfterPulli
                 CMenuKeyboardTypewriterAfterpulli.Checked = True
                 cmLeftTypewriterAfterPulli.Checked = True
-            Case 4
+            Case DriverTamil99
                 CMenuKeyboardTamil99.Checked = True
                 cmLeftTamil99.Checked = True
         End Select
