@@ -678,7 +678,7 @@ Public Class frmStartScreen
             ' sent next start a drag of the whole window.
             ReleaseCapture()
             ' Send Message.
-            SendMessage(CType(Handle.ToInt32, IntPtr), _
+            SendMessage(Handle, _
                 161, CType(2, IntPtr), _
                 CType(0, IntPtr))
         End If

@@ -76,10 +76,10 @@ Public Class frmeeZeeTamil
 
                     SetWindowTypingMode(Me.Handle)
 
-                    modWindow.SendMessage(modWindow.GetForegroundWindow, 7, CType(0, IntPtr), CType(0, IntPtr)) ' WM_SETFOCUS
+                    modWindow.SendMessage(modWindow.GetForegroundWindow, 7, IntPtr.Zero, IntPtr.Zero) ' WM_SETFOCUS
 
                     ' Cleared so the next move captures the target again.
-                    ForeGroundWindow = CType(0, IntPtr)
+                    ForeGroundWindow = IntPtr.Zero
 
                 End If
 
@@ -109,9 +109,9 @@ Public Class frmeeZeeTamil
                         SetWindowTypingMode(Me.Handle)
 
                         modWindow.SetForegroundWindow(ForeGroundWindow)
-                        modWindow.SendMessage(ForeGroundWindow, 7, CType(0, IntPtr), CType(0, IntPtr)) ' WM_SETFOCUS
+                        modWindow.SendMessage(ForeGroundWindow, 7, IntPtr.Zero, IntPtr.Zero) ' WM_SETFOCUS
 
-                        ForeGroundWindow = CType(0, IntPtr)
+                        ForeGroundWindow = IntPtr.Zero
 
                     End If
 
