@@ -194,9 +194,8 @@ Partial Public Class frmKeyboard
                             ' made while it is False passes the event through unhandled.
                             KeyFlag = False
                             ' Flag 3 is extended-key (1) plus key-up (2), so this only releases
-                            ' virtual key 16, the shift key. Keys 17 and 18 below are control and
-                            ' alt.
-                            Keybd_event(16, &H45, 3, 0)
+                            ' the shift key, as the same call below releases control and alt.
+                            Keybd_event(Keys.ShiftKey, &H45, 3, 0)
                             KeyFlag = True
 
                             Return CType(1, IntPtr)
@@ -291,7 +290,7 @@ Partial Public Class frmKeyboard
                             ButtonRControlKey.ForeColor = Color.White
 
                             KeyFlag = False
-                            Keybd_event(17, &H45, 3, 0)
+                            Keybd_event(Keys.ControlKey, &H45, 3, 0)
                             KeyFlag = True
 
                             Return CType(1, IntPtr)
@@ -351,7 +350,7 @@ Partial Public Class frmKeyboard
                             ButtonRMenu.ForeColor = Color.White
 
                             KeyFlag = False
-                            Keybd_event(18, &H45, 3, 0)
+                            Keybd_event(Keys.Menu, &H45, 3, 0)
                             KeyFlag = True
 
                             Return CType(1, IntPtr)
@@ -444,7 +443,7 @@ Partial Public Class frmKeyboard
 
 
                             KeyFlag = False
-                            Keybd_event(16, &H45, 3, 0)
+                            Keybd_event(Keys.ShiftKey, &H45, 3, 0)
                             KeyFlag = True
 
                         End If
@@ -463,7 +462,7 @@ Partial Public Class frmKeyboard
                             ButtonRMenu.ForeColor = Color.White
 
                             KeyFlag = False
-                            Keybd_event(18, &H45, 3, 0)
+                            Keybd_event(Keys.Menu, &H45, 3, 0)
                             KeyFlag = True
 
                         End If
@@ -482,7 +481,7 @@ Partial Public Class frmKeyboard
                             ButtonRControlKey.ForeColor = Color.White
 
                             KeyFlag = False
-                            Keybd_event(17, &H45, 3, 0)
+                            Keybd_event(Keys.ControlKey, &H45, 3, 0)
                             KeyFlag = True
 
                         End If
@@ -1517,7 +1516,7 @@ Partial Public Class frmKeyboard
             AltState = False
             SetModifierLook(ButtonLMenu, ButtonRMenu, False)
             KeyFlag = False
-            Keybd_event(18, &H45, 3, 0)
+            Keybd_event(Keys.Menu, &H45, 3, 0)
             KeyFlag = True
         End If
 
@@ -1525,7 +1524,7 @@ Partial Public Class frmKeyboard
             ControlState = False
             SetModifierLook(ButtonLControlKey, ButtonRControlKey, False)
             KeyFlag = False
-            Keybd_event(17, &H45, 3, 0)
+            Keybd_event(Keys.ControlKey, &H45, 3, 0)
             KeyFlag = True
         End If
 
@@ -1552,8 +1551,8 @@ Partial Public Class frmKeyboard
         SetModifierLook(ButtonCapsLock, ButtonCapsLock, CapsLockState)
 
         KeyFlag = False
-        Keybd_event(20, &H45, 1, 0)
-        Keybd_event(20, &H45, 3, 0)
+        Keybd_event(Keys.CapsLock, &H45, 1, 0)
+        Keybd_event(Keys.CapsLock, &H45, 3, 0)
         KeyFlag = True
 
     End Sub
@@ -1578,7 +1577,7 @@ Partial Public Class frmKeyboard
         SetKeyboard()
 
         KeyFlag = False
-        Keybd_event(16, &H45, IIf(Latched, 1, 3), 0)
+        Keybd_event(Keys.ShiftKey, &H45, IIf(Latched, 1, 3), 0)
         KeyFlag = True
 
     End Sub
