@@ -154,13 +154,13 @@ Public Class dlgSettings
     End Sub
 
     Private Sub ResetLinkLabels()
-        Dim frm As LinkLabel
+        Dim lnklbl As LinkLabel
         ' Every control in Panel1 is cast to LinkLabel, so adding any other control type there
         ' throws at run time.
-        For Each frm In splitSettings.Panel1.Controls
+        For Each lnklbl In splitSettings.Panel1.Controls
             'To set the state Link Label to its normal state
-            Dim font As New Drawing.Font(frm.Font.Name, frm.Font.Size, FontStyle.Regular)
-            frm.Font = font
+            Dim font As New Drawing.Font(lnklbl.Font.Name, lnklbl.Font.Size, FontStyle.Regular)
+            lnklbl.Font = font
         Next
     End Sub
 
