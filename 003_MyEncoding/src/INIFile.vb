@@ -93,7 +93,7 @@ Public Class INIFile
         Flush()
     End Sub
 
-    '删除字符串
+    '删除段落
     Public Sub DeleteSection(ByVal Section As String)
         ' A null value pointer removes the named section together with all of its keys.
         WritePrivateProfileSection(Section, IntPtr.Zero, INIFileName)
