@@ -42,7 +42,7 @@ Public Class INIFile
         Flush()
     End Sub
 
-    Public Sub DeleteString(ByVal Section As String)
+    Public Sub DeleteSection(ByVal Section As String)
 
         WritePrivateProfileSection(Section, IntPtr.Zero, INIFileName)
 

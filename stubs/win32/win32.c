@@ -164,7 +164,7 @@ int WritePrivateProfileStringA(const char *app, const char *key, const char *val
     return 1;
 }
 
-/* Called with no list only (INIFile.DeleteString): deletes the section with its keys. */
+/* Called with no list only (INIFile.DeleteSection): deletes the section with its keys. */
 int WritePrivateProfileSection(const char *app, const char *list, const char *path)
 {
     Ini f; ini_read(&f, path);
