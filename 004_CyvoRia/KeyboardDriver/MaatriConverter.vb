@@ -1,6 +1,6 @@
 ''' <summary>
 ''' What the TACE16 drivers need of Maatri's main form (005): its UnicodetoTACE16, compiled in from
-''' frmMaatri.6.vb, which reports its progress on these two status strip items.
+''' frmMaatri.UnicodeToTACE16.vb, which reports its progress on these two status strip items.
 ''' </summary>
 Partial Public Class frmMaatri
 
