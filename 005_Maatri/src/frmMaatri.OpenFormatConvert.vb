@@ -1,9 +1,6 @@
 Imports System.Threading
 Imports Microsoft.Office.Interop
-Imports Maatri.Unicode
 Imports Maatri.Tam
-Imports Maatri.Tace16
-Imports Maatri.Ascii
 Imports Maatri.Tab
 Imports Maatri.Harmini
 Imports Maatri.TSCII

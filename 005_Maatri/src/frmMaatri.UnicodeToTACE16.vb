@@ -25,7 +25,6 @@ Partial Public Class frmMaatri
         Dim IntCode As Integer
         Dim IntCharNext As Integer
         Dim IntCharNext2 As Integer
-        Dim IntCharNext3 As Integer
 
         Dim i As Long
 
