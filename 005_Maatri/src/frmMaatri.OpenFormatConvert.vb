@@ -2,7 +2,7 @@ Imports System.Threading
 Imports Microsoft.Office.Interop
 Imports Maatri.Tam
 Imports Maatri.Tab
-Imports Maatri.Harmini
+Imports Maatri.Tharmini
 Imports Maatri.TSCII
 Imports Maatri.ShreeLipi
 Imports Maatri.Anu
@@ -301,7 +301,7 @@ Partial Public Class frmMaatri
         trd = Nothing
     End Sub
 
-    Private Sub FormatAsSource_SourceLengh()
+    Private Sub FormatAsSource_SourceLength()
         rtxtSource.SaveFile(System.IO.Path.GetTempPath + "\source", RichTextBoxStreamType.RichText)
         rtxtConvert.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
         If IsNothing(trd) Then
@@ -337,7 +337,7 @@ Partial Public Class frmMaatri
                 rtxtSource.HideSelection = True
                 ' The longer of the two texts drives the word walk.
                 If rtxtSource.TextLength > rtxtConvert.TextLength Then
-                    FormatAsSource_SourceLengh()
+                    FormatAsSource_SourceLength()
                 Else
                     FormatAsSource()
                 End If
@@ -568,7 +568,7 @@ Partial Public Class frmMaatri
                 SendMessage(rtxtConvert.Handle, WM_SETREDRAW, 0, 0)
                 rtxtSource.HideSelection = True
                 If rtxtSource.TextLength > rtxtConvert.TextLength Then
-                    FormatAsSource_SourceLengh()
+                    FormatAsSource_SourceLength()
                 Else
                     FormatAsSource()
                 End If

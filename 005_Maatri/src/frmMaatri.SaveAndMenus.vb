@@ -196,7 +196,7 @@ Partial Public Class frmMaatri
             ' Hides selection changes made during formatting.
             rtxtSource.HideSelection = True
             If rtxtSource.TextLength > rtxtConvert.TextLength Then
-                FormatAsSource_SourceLengh()
+                FormatAsSource_SourceLength()
             Else
                 FormatAsSource()
             End If

@@ -1,4 +1,4 @@
-Namespace Harmini
+Namespace Tharmini
 
     ''' <summary>
     ''' Bhamini, the Tamil font encoding on ASCII codes. Written from the public code chart: the
