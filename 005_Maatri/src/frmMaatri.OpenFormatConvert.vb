@@ -152,49 +152,49 @@ Partial Public Class frmMaatri
         ProcessVisible(True)
         Dim k As Long = 0
         Dim m As Long = 0
-        Dim rtxtdummy As New RichTextBox
-        Dim rtbdummy As New RichTextBox
-        rtxtdummy.LoadFile(System.IO.Path.GetTempPath + "\source")
-        rtbdummy.LoadFile(System.IO.Path.GetTempPath + "\convert")
-        For i As Integer = 0 To rtbdummy.TextLength - 1
-            Dim slco As Integer = AscW(rtbdummy.Text.Substring(i, 1))
+        Dim rtxtSourceCopy As New RichTextBox
+        Dim rtxtConvertCopy As New RichTextBox
+        rtxtSourceCopy.LoadFile(System.IO.Path.GetTempPath + "\source")
+        rtxtConvertCopy.LoadFile(System.IO.Path.GetTempPath + "\convert")
+        For i As Integer = 0 To rtxtConvertCopy.TextLength - 1
+            Dim slco As Integer = AscW(rtxtConvertCopy.Text.Substring(i, 1))
             'find the local chars
-            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtbdummy.TextLength - 1 Then
+            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtConvertCopy.TextLength - 1 Then
                 ' Selects from the start of the current word up to, but not including, the
                 ' separator (the last character is taken when it is no separator), then moves m
                 ' past the separator. Example: for "ab cd", at i = 2 this selects (0, 2) = "ab" and
                 ' m becomes 3; at i = 4 it selects (3, 2) = "cd".
-                rtbdummy.Select(m, If(slco = 32 Or slco = 10 Or slco = 13, i, i + 1) - m)
+                rtxtConvertCopy.Select(m, If(slco = 32 Or slco = 10 Or slco = 13, i, i + 1) - m)
                 m = i + 1
                 ' The scan resumes at k, just past the previous source word, and Exit For ends it
                 ' after one word. Each converted word therefore takes exactly one source word's
                 ' format, paired by position. The nth word here gets the nth word's format there.
-                For j As Integer = k To rtxtdummy.TextLength - 1
-                    Dim slcs As Integer = AscW(rtxtdummy.Text.Substring(j, 1))
-                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtxtdummy.TextLength - 1 Then
-                        rtxtdummy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
+                For j As Integer = k To rtxtSourceCopy.TextLength - 1
+                    Dim slcs As Integer = AscW(rtxtSourceCopy.Text.Substring(j, 1))
+                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtxtSourceCopy.TextLength - 1 Then
+                        rtxtSourceCopy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
                         ' SelectionFont is Nothing when the selected range holds more than one
                         ' font. The selection is shortened by one character from its end until a
                         ' single font covers it, so a mixed word takes the format of its leading
                         ' run.
-                        While rtxtdummy.SelectionFont Is Nothing
-                            Dim len As Integer = rtxtdummy.SelectionLength
-                            rtxtdummy.Select(k, len - 1)
+                        While rtxtSourceCopy.SelectionFont Is Nothing
+                            Dim len As Integer = rtxtSourceCopy.SelectionLength
+                            rtxtSourceCopy.Select(k, len - 1)
                         End While
                         k = j + 1
                         ' A failure on one word shows a message box from the worker and the walk
                         ' continues with the next word.
                         Try
-                            rtbdummy.SelectionFont = rtxtdummy.SelectionFont
-                            rtbdummy.SelectionColor = rtxtdummy.SelectionColor
-                            rtbdummy.SelectionAlignment = rtxtdummy.SelectionAlignment
-                            rtbdummy.SelectionBullet = rtxtdummy.SelectionBullet
-                            rtbdummy.SelectionIndent = rtxtdummy.SelectionIndent
-                            rtbdummy.SelectionHangingIndent = rtxtdummy.SelectionHangingIndent
-                            rtbdummy.SelectionCharOffset = rtxtdummy.SelectionCharOffset
-                            rtbdummy.SelectionRightIndent = rtxtdummy.SelectionRightIndent
-                            rtbdummy.SelectionTabs = rtxtdummy.SelectionTabs
-                            rtbdummy.ShowSelectionMargin = rtxtdummy.ShowSelectionMargin
+                            rtxtConvertCopy.SelectionFont = rtxtSourceCopy.SelectionFont
+                            rtxtConvertCopy.SelectionColor = rtxtSourceCopy.SelectionColor
+                            rtxtConvertCopy.SelectionAlignment = rtxtSourceCopy.SelectionAlignment
+                            rtxtConvertCopy.SelectionBullet = rtxtSourceCopy.SelectionBullet
+                            rtxtConvertCopy.SelectionIndent = rtxtSourceCopy.SelectionIndent
+                            rtxtConvertCopy.SelectionHangingIndent = rtxtSourceCopy.SelectionHangingIndent
+                            rtxtConvertCopy.SelectionCharOffset = rtxtSourceCopy.SelectionCharOffset
+                            rtxtConvertCopy.SelectionRightIndent = rtxtSourceCopy.SelectionRightIndent
+                            rtxtConvertCopy.SelectionTabs = rtxtSourceCopy.SelectionTabs
+                            rtxtConvertCopy.ShowSelectionMargin = rtxtSourceCopy.ShowSelectionMargin
                         Catch ex As Exception
                             MsgBox(ex.Message)
                         End Try
@@ -205,7 +205,7 @@ Partial Public Class frmMaatri
             End If
             ' Example: i = 50 of 200 characters gives 25. The highest i is length - 1, so the
             ' value stays below 100 and fits the Byte parameter.
-            SetProcessValue(CByte((i / rtbdummy.TextLength) * 100))
+            SetProcessValue(CByte((i / rtxtConvertCopy.TextLength) * 100))
             SetStatusText("Formatting... (" + tspProcess.Value.ToString + "%). Press ESC to cancel")
             RefreshStatus()
 
@@ -213,7 +213,7 @@ Partial Public Class frmMaatri
         ' The result goes back through the temp file, and SetConvertFile loads it into the visible
         ' pane on the UI thread. Save, then load, then delete: deleting first would leave
         ' SetConvertFile nothing to read.
-        rtbdummy.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
+        rtxtConvertCopy.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
         SetConvertFile()
         System.IO.File.Delete(System.IO.Path.GetTempPath + "\convert")
         System.IO.File.Delete(System.IO.Path.GetTempPath + "\source")
@@ -249,36 +249,36 @@ Partial Public Class frmMaatri
         ProcessVisible(True)
         Dim k As Long = 0
         Dim m As Long = 0
-        Dim rtxtdummy As New RichTextBox
-        Dim rtbdummy As New RichTextBox
-        rtxtdummy.LoadFile(System.IO.Path.GetTempPath + "\source")
-        rtbdummy.LoadFile(System.IO.Path.GetTempPath + "\convert")
-        For i As Integer = 0 To rtxtdummy.TextLength - 1
-            Dim slco As Integer = AscW(rtxtdummy.Text.Substring(i, 1))
+        Dim rtxtSourceCopy As New RichTextBox
+        Dim rtxtConvertCopy As New RichTextBox
+        rtxtSourceCopy.LoadFile(System.IO.Path.GetTempPath + "\source")
+        rtxtConvertCopy.LoadFile(System.IO.Path.GetTempPath + "\convert")
+        For i As Integer = 0 To rtxtSourceCopy.TextLength - 1
+            Dim slco As Integer = AscW(rtxtSourceCopy.Text.Substring(i, 1))
             'find the local chars
-            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtdummy.TextLength - 1 Then
-                rtxtdummy.Select(m, If(slco = 32 Or slco = 10 Or slco = 13, i, i + 1) - m)
+            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtSourceCopy.TextLength - 1 Then
+                rtxtSourceCopy.Select(m, If(slco = 32 Or slco = 10 Or slco = 13, i, i + 1) - m)
                 m = i + 1
-                For j As Integer = k To rtbdummy.TextLength - 1
-                    Dim slcs As Integer = AscW(rtbdummy.Text.Substring(j, 1))
-                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtbdummy.TextLength - 1 Then
-                        rtbdummy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
-                        While rtxtdummy.SelectionFont Is Nothing
-                            Dim len As Integer = rtxtdummy.SelectionLength
-                            rtxtdummy.Select(rtxtdummy.SelectionStart, len - 1)
+                For j As Integer = k To rtxtConvertCopy.TextLength - 1
+                    Dim slcs As Integer = AscW(rtxtConvertCopy.Text.Substring(j, 1))
+                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtxtConvertCopy.TextLength - 1 Then
+                        rtxtConvertCopy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
+                        While rtxtSourceCopy.SelectionFont Is Nothing
+                            Dim len As Integer = rtxtSourceCopy.SelectionLength
+                            rtxtSourceCopy.Select(rtxtSourceCopy.SelectionStart, len - 1)
                         End While
                         k = j + 1
                         Try
-                            rtbdummy.SelectionFont = rtxtdummy.SelectionFont
-                            rtbdummy.SelectionColor = rtxtdummy.SelectionColor
-                            rtbdummy.SelectionAlignment = rtxtdummy.SelectionAlignment
-                            rtbdummy.SelectionBullet = rtxtdummy.SelectionBullet
-                            rtbdummy.SelectionIndent = rtxtdummy.SelectionIndent
-                            rtbdummy.SelectionHangingIndent = rtxtdummy.SelectionHangingIndent
-                            rtbdummy.SelectionCharOffset = rtxtdummy.SelectionCharOffset
-                            rtbdummy.SelectionRightIndent = rtxtdummy.SelectionRightIndent
-                            rtbdummy.SelectionTabs = rtxtdummy.SelectionTabs
-                            rtbdummy.ShowSelectionMargin = rtxtdummy.ShowSelectionMargin
+                            rtxtConvertCopy.SelectionFont = rtxtSourceCopy.SelectionFont
+                            rtxtConvertCopy.SelectionColor = rtxtSourceCopy.SelectionColor
+                            rtxtConvertCopy.SelectionAlignment = rtxtSourceCopy.SelectionAlignment
+                            rtxtConvertCopy.SelectionBullet = rtxtSourceCopy.SelectionBullet
+                            rtxtConvertCopy.SelectionIndent = rtxtSourceCopy.SelectionIndent
+                            rtxtConvertCopy.SelectionHangingIndent = rtxtSourceCopy.SelectionHangingIndent
+                            rtxtConvertCopy.SelectionCharOffset = rtxtSourceCopy.SelectionCharOffset
+                            rtxtConvertCopy.SelectionRightIndent = rtxtSourceCopy.SelectionRightIndent
+                            rtxtConvertCopy.SelectionTabs = rtxtSourceCopy.SelectionTabs
+                            rtxtConvertCopy.ShowSelectionMargin = rtxtSourceCopy.ShowSelectionMargin
                         Catch ex As Exception
                             MsgBox(ex.Message)
                         End Try
@@ -286,11 +286,11 @@ Partial Public Class frmMaatri
                     End If
                 Next
             End If
-            SetProcessValue(CByte((i / rtxtdummy.TextLength) * 100))
+            SetProcessValue(CByte((i / rtxtSourceCopy.TextLength) * 100))
             SetStatusText("Formatting... (" + tspProcess.Value.ToString + "%). Press ESC to cancel")
             RefreshStatus()
         Next
-        rtbdummy.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
+        rtxtConvertCopy.SaveFile(System.IO.Path.GetTempPath + "\convert", RichTextBoxStreamType.RichText)
         SetConvertFile()
 
         System.IO.File.Delete(System.IO.Path.GetTempPath + "\convert")
