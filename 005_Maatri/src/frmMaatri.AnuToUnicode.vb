@@ -19,7 +19,7 @@ Partial Public Class frmMaatri
         Dim iDataAscii As Integer
         ' A value of 1 means no vowel part is pending. Any other value is the code of a vowel part
         ' that was typed before its consonant.
-        Dim iDataselectionstate As Integer = 1
+        Dim iPendingSign As Integer = 1
 
         ' Some branches add 1 to lCount inside the loop to skip a vowel sign that has already been
         ' used. lCount never passes Length - 1 because of the padding space.
@@ -69,7 +69,7 @@ Partial Public Class frmMaatri
                 ' them after it. They are held here until the next consonant is written. A later
                 ' vowel part replaces one that is still pending.
                 Case 216, 188, 231 'Vowel part
-                    iDataselectionstate = iDataAscii
+                    iPendingSign = iDataAscii
                 ' Each code in this list must also appear in the inner Select. If it does not,
                 ' only the vowel sign is written and the consonant is lost.
                 Case 62, 66, 81, 92, 101, 107, 118, 119, 166, 170, 171, 173, 179, 195, 196, 197, 199, 219, 229, 233, 239, 240, 244 'Consonants
@@ -100,7 +100,7 @@ Partial Public Class frmMaatri
                     End Select
                     ' With no pending vowel part, a following 86 adds the aa sign to this
                     ' consonant, and that byte is used up.
-                    If iDataselectionstate = 1 Then
+                    If iPendingSign = 1 Then
                         If AscW(Source.Substring(lCount + 1, 1)) = 86 Then
                             sTarget &= "ா"
                             lCount += 1
@@ -109,7 +109,7 @@ Partial Public Class frmMaatri
                         ' A consonant is always followed by at least the padding space, so this
                         ' read stays in range.
                         Dim iNextAscii As Integer = AscW(Source.Substring(lCount + 1, 1))
-                        Select Case iDataselectionstate
+                        Select Case iPendingSign
                             Case 216
                                 ' The legacy text splits o and au around the consonant. The
                                 ' pending vowel part combined with the byte after the consonant
@@ -134,7 +134,7 @@ Partial Public Class frmMaatri
                                 sTarget &= "ை"
                         End Select
                         ' Each consonant uses up the pending vowel part, so it applies only once.
-                        iDataselectionstate = 1
+                        iPendingSign = 1
                     End If
                 ' Each of these single bytes is a consonant with a vowel sign already joined to
                 ' it, so no look-ahead or pending vowel part applies.

@@ -20,16 +20,16 @@ Partial Public Class frmMaatri
         ' Concatenating onto Nothing acts like concatenating onto an empty string, so the first
         ' append needs no special case.
         Dim mText As String = Nothing
-        Dim keyCode As Integer
+        Dim charCode As Integer
         Dim Counter As Long
         ' A value of 1 means no vowel sign is pending. 166, 167 or 168 means a vowel sign was
         ' typed before its consonant and is held back until the next consonant appears.
-        Dim mCheck As Integer = 1
+        Dim mPendingSign As Integer = 1
         ' The body adds one to Counter to skip a code it has already used, so that code is never
         ' handled again.
         For Counter = 0 To Source.Length - 1
-            keyCode = AscW(Source.Substring(Counter, 1))
-            Select Case keyCode
+            charCode = AscW(Source.Substring(Counter, 1))
+            Select Case charCode
                 Case 8218
                     mText = mText + "ஸ்ரீ"
                 Case 171
@@ -122,7 +122,7 @@ Partial Public Class frmMaatri
                 ' consonants with a built-in vowel leave it pending. Unicode puts the vowel sign
                 ' after the consonant, so it is written here, after the consonant letter.
                 Case 8230, 8222, 402, 8224, 8225, 184 To 201
-                    Select Case keyCode
+                    Select Case charCode
                         Case 184
                             mText = mText + "க"
                         Case 185
@@ -172,7 +172,7 @@ Partial Public Class frmMaatri
                         Case 8225
                             mText = mText + "க்ஷ"
                     End Select
-                    If mCheck = 1 Then
+                    If mPendingSign = 1 Then
                         ' With no sign pending, a following 161 becomes the aa sign. It is skipped
                         ' so the else branch does not copy it through as a raw character.
                         If AscW(Source.Substring(Counter + 1, 1)) = 161 Then
@@ -181,7 +181,7 @@ Partial Public Class frmMaatri
                         End If
                     Else
                         Dim nextCode As Integer = AscW(Source.Substring(Counter + 1, 1))
-                        Select Case mCheck
+                        Select Case mPendingSign
                             Case 166
                                 If nextCode = 161 Then
                                     mText = mText + "ொ"
@@ -203,7 +203,7 @@ Partial Public Class frmMaatri
                                 mText = mText + "ை"
                         End Select
                         ' Each pending sign attaches to exactly one consonant.
-                        mCheck = 1
+                        mPendingSign = 1
                     End If
 
                 Case 202
@@ -288,14 +288,14 @@ Partial Public Class frmMaatri
                 Case 166
                     ' Nothing is written yet. A second prefix code before a consonant replaces the
                     ' first one. A sign still pending when the loop ends is never written.
-                    mCheck = 166
+                    mPendingSign = 166
                 Case 167
-                    mCheck = 167
+                    mPendingSign = 167
                 Case 168
-                    mCheck = 168
+                    mPendingSign = 168
                 Case Else
                     ' Unlisted codes, including ASCII and the pad space, pass through unchanged.
-                    mText = mText + ChrW(keyCode)
+                    mText = mText + ChrW(charCode)
             End Select
             ' Division here is floating point, and the result is rounded into Value. For example,
             ' 49 of 100 gives 49. The value tops out at (Length-1)/Length*100, so it never goes
