@@ -159,7 +159,7 @@ Partial Public Class frmMaatri
         For i As Integer = 0 To rtxtConvertCopy.TextLength - 1
             Dim slco As Integer = AscW(rtxtConvertCopy.Text.Substring(i, 1))
             'find the local chars
-            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtConvertCopy.TextLength - 1 Then
+            If slco = 32 Or slco = 10 Or slco = 13 Or i = rtxtConvertCopy.TextLength - 1 Then
                 ' Selects from the start of the current word up to, but not including, the
                 ' separator (the last character is taken when it is no separator), then moves m
                 ' past the separator. Example: for "ab cd", at i = 2 this selects (0, 2) = "ab" and
@@ -171,7 +171,7 @@ Partial Public Class frmMaatri
                 ' format, paired by position. The nth word here gets the nth word's format there.
                 For j As Integer = k To rtxtSourceCopy.TextLength - 1
                     Dim slcs As Integer = AscW(rtxtSourceCopy.Text.Substring(j, 1))
-                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtxtSourceCopy.TextLength - 1 Then
+                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or j = rtxtSourceCopy.TextLength - 1 Then
                         rtxtSourceCopy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
                         ' SelectionFont is Nothing when the selected range holds more than one
                         ' font. The selection is shortened by one character from its end until a
@@ -256,12 +256,12 @@ Partial Public Class frmMaatri
         For i As Integer = 0 To rtxtSourceCopy.TextLength - 1
             Dim slco As Integer = AscW(rtxtSourceCopy.Text.Substring(i, 1))
             'find the local chars
-            If slco = 32 Or slco = 10 Or slco = 13 Or slco = 13 Or i = rtxtSourceCopy.TextLength - 1 Then
+            If slco = 32 Or slco = 10 Or slco = 13 Or i = rtxtSourceCopy.TextLength - 1 Then
                 rtxtSourceCopy.Select(m, If(slco = 32 Or slco = 10 Or slco = 13, i, i + 1) - m)
                 m = i + 1
                 For j As Integer = k To rtxtConvertCopy.TextLength - 1
                     Dim slcs As Integer = AscW(rtxtConvertCopy.Text.Substring(j, 1))
-                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or slcs = 13 Or j = rtxtConvertCopy.TextLength - 1 Then
+                    If slcs = 32 Or slcs = 10 Or slcs = 13 Or j = rtxtConvertCopy.TextLength - 1 Then
                         rtxtConvertCopy.Select(k, If(slcs = 32 Or slcs = 10 Or slcs = 13, j, j + 1) - k)
                         While rtxtSourceCopy.SelectionFont Is Nothing
                             Dim len As Integer = rtxtSourceCopy.SelectionLength

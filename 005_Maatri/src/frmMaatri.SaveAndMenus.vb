@@ -73,14 +73,12 @@ Partial Public Class frmMaatri
         If rtxtSource.Focused Then
             FontDialog.Font = rtxtSource.SelectionFont
             If FontDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim font1 As New Font(FontDialog.Font.Name, FontDialog.Font.Size, FontDialog.Font.Style)
-                rtxtSource.SelectionFont = font1
+                rtxtSource.SelectionFont = New Font(FontDialog.Font.Name, FontDialog.Font.Size, FontDialog.Font.Style)
             End If
         ElseIf rtxtConvert.Focused Then
             FontDialog.Font = rtxtConvert.SelectionFont
             If FontDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim font2 As New Font(FontDialog.Font.Name, FontDialog.Font.Size, FontDialog.Font.Style)
-                rtxtConvert.SelectionFont = font2
+                rtxtConvert.SelectionFont = New Font(FontDialog.Font.Name, FontDialog.Font.Size, FontDialog.Font.Style)
             End If
         End If
     End Sub
