@@ -37,7 +37,7 @@ Public Class frmUpdate
         ' A server that sends no length gives -1, and the bar then stays at 0.
         Dim percentage As Double = If(totalBytes > 0, bytesIn / totalBytes * 100, 0)
         lblCompleted.Text = Math.Truncate((bytesIn / 1024)).ToString & " KB out of " & Math.Truncate((totalBytes / 1024)).ToString & " KB received."
-        pbstatus.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        pbstatus.Value = CInt(Math.Truncate(percentage))
         lblPercent.Text = pbstatus.Value & "% completed."
 
         Me.Text = "CyvoRia Update Downloading... " + pbstatus.Value.ToString + "%"
@@ -49,12 +49,12 @@ Public Class frmUpdate
                 ' A failed download is reported as the failures below are; nothing is started.
                 If e.Error IsNot Nothing Then Throw e.Error
                 Process.Start(filedownload)
-                Dim conect As String = "Server=db.updates.example; Database=cyvoria; User Id=<db-user>; password=<db-password>"
-                Using sqlconection As New SqlConnection(conect)
-                    sqlconection.Open()
+                Dim connectionString As String = "Server=db.updates.example; Database=cyvoria; User Id=<db-user>; password=<db-password>"
+                Using connection As New SqlConnection(connectionString)
+                    connection.Open()
                     Using cmd As New SqlCommand
 
-                        cmd.Connection = sqlconection
+                        cmd.Connection = connection
                         cmd.CommandText = "INSERT INTO UPDOWN VALUES (@version, sysdatetime())"
                         cmd.Parameters.AddWithValue("@version", My.Application.Info.Version.ToString)
                         cmd.ExecuteNonQuery()
