@@ -21,7 +21,7 @@ Public Class frmMyEncoding
     Private EncodingName As String
     Private FontName As String
     Private EnterKeyInsert As Boolean = True
-    Private EnterKeyInsertoCompose As Boolean = False
+    Private EnterKeyInserttoCompose As Boolean = False
     Private MouseLeftInsert As Boolean = False
     Private MouseLeftInserttoCompose As Boolean = True
     ''' <summary>
@@ -314,7 +314,7 @@ Public Class frmMyEncoding
 
         ReadInstalledEncodings()
         rbEnterInsert.Checked = EnterKeyInsert
-        rbEnterInserttoCompose.Checked = EnterKeyInsertoCompose
+        rbEnterInserttoCompose.Checked = EnterKeyInserttoCompose
         rbLeftButtonInsert.Checked = MouseLeftInsert
         rbLeftButtonInserttoCompose.Checked = MouseLeftInserttoCompose
         btnSave.Enabled = False
@@ -593,7 +593,7 @@ Public Class frmMyEncoding
     End Sub
 
     Private Sub rbEnterInserttoCompose_CheckedChanged(sender As Object, e As EventArgs) Handles rbEnterInserttoCompose.CheckedChanged
-        EnterKeyInsertoCompose = rbEnterInserttoCompose.Checked
+        EnterKeyInserttoCompose = rbEnterInserttoCompose.Checked
     End Sub
 
     Private Sub rbLeftButtonInsert_CheckedChanged(sender As Object, e As EventArgs) Handles rbLeftButtonInsert.CheckedChanged
