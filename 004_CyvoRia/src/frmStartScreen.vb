@@ -680,7 +680,7 @@ Public Class frmStartScreen
             ' Send Message.
             SendMessage(Handle, _
                 161, CType(2, IntPtr), _
-                CType(0, IntPtr))
+                IntPtr.Zero)
         End If
     End Sub
 #End Region
